@@ -200,7 +200,7 @@ Public Class CommErr
         msgBuff = errObjectList.errMessageId.ToString + "：" + errObjectList.errMessage.ToString
         If Addmode = False Then
             'メッセージが上書きモードの場合
-            errMessageBox.Lines = Nothing
+            errMessageBox.Lines = {}
             errMessageBox.Text = msgBuff
         Else
             'メッセージが追記モードの場合
@@ -319,7 +319,7 @@ Public Class CommErr
     ''' <remarks></remarks>
     Public Sub resetErrorMsg(ByVal errMessageBox As System.Windows.Forms.RichTextBox)
 
-        errMessageBox.Lines = Nothing
+        errMessageBox.Lines = {}
 
     End Sub
     ''' <summary>

@@ -2994,6 +2994,9 @@ Public Module Common
 
     Public Function CheckFileExist(ByVal FileName As String) As Boolean
 
+        ' Existence checks and folder calls take the platform's separator; opening a file keeps
+        ' the "\" paths as they are (MONO_IOMAP maps those).
+        FileName = FileName.Replace("\", Path.DirectorySeparatorChar)
         If System.IO.File.Exists(FileName) Then
             '存在する時の処理
             Return True
@@ -3131,6 +3134,7 @@ Public Module Common
 
     Public Function CheckDirectoryExist(ByVal DirectoryPath As String) As Boolean
 
+        DirectoryPath = DirectoryPath.Replace("\", Path.DirectorySeparatorChar)
         If System.IO.Directory.Exists(DirectoryPath) Then
 
             'ディレクトリが存在する時は、正常終了とする
@@ -3150,6 +3154,7 @@ Public Module Common
     ''' <remarks></remarks>
     Public Function makeDirectory(ByVal DirectoryPath As String) As Boolean
 
+        DirectoryPath = DirectoryPath.Replace("\", Path.DirectorySeparatorChar)
         Try
             If System.IO.Directory.Exists(DirectoryPath) Then
 

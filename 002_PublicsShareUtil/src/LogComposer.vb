@@ -37,6 +37,8 @@ Public Class LogComposer
         ' The path takes the form <LogFileDirectory>\yyyyMM\yyyyMMdd_<Env>.log, with one folder
         ' for each month.
         m_logFilePath = m_logFileDir & "\" & dtToday & "_" & m_Env & ".log"
+        ' Folder calls take the platform's separator (see Common.CheckFileExist).
+        m_logFileDir = m_logFileDir.Replace("\", Path.DirectorySeparatorChar)
 
 
         ' The month folder must exist before the first write. CreateDirectory also creates any

@@ -197,7 +197,10 @@ Public Class UserStatusBar
         ' Every invalidation replaces the user ID panel text with CommInfo.UserID, so a value set
         ' through UserId lasts only until the next repaint.
         UserIdPanel.Text = CommInfo.UserID
-        CurrentTime = Now.ToString("yyyy/MM/dd HH:mm:ss ")
+        ' Under Mono every assignment to a panel's Text invalidates the bar again, so only a
+        ' changed time is assigned.
+        Dim currentTimeText As String = Now.ToString("yyyy/MM/dd HH:mm:ss ")
+        If CurrentTime <> currentTimeText Then CurrentTime = currentTimeText
     End Sub
 #End Region
 

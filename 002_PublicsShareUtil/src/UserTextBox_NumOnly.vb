@@ -41,7 +41,7 @@ Public Class UserTextBox_NumOnly
         End Set
     End Property
 
-    Protected Overrides Sub WndProc(ByRef m As Message)
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         Dim KPEArgs As System.Windows.Forms.KeyPressEventArgs
 
         'WM_PASTE:クリップボードからコピーされたデータをコントロールにペーストしようとする(貼り付け)

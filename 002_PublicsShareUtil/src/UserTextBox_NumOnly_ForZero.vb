@@ -40,7 +40,7 @@ Public Class UserTextBox_NumOnly_ForZero
         End Set
     End Property
 
-    Protected Overrides Sub WndProc(ByRef m As Message)
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         Dim KPEArgs As System.Windows.Forms.KeyPressEventArgs
 
         'WM_PASTE:クリップボードからコピーされたデータをコントロールにペーストしようとする(貼り付け)

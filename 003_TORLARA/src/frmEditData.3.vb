@@ -93,7 +93,7 @@ Partial Public Class frmEditData
         Dim seikyu_ym As String
         Dim dtmWork As Common.nengappi_status
 
-        With MyBase.drvRezeptData
+        With Me.drvRezeptData
             seikyu_ym = .Item("SEIKYU_YM")
             '請求年月
             lblSeikyuGengo.Text = GetJGengo(Mid(seikyu_ym, 1, 1)) '元号
@@ -228,7 +228,7 @@ Partial Public Class frmEditData
         Dim logParam As String() = {methodName}
         logs.DebugMsgLog("MWMA0001D", logParam, "")
 
-        With MyBase.drvRezeptData
+        With Me.drvRezeptData
             '提出先コード
             .Item("TEISYUTSUSAKI_CD") = cmbTeisyutsusaki.SelectedValue
             ' Each code column is saved with a matching _DISP name looked up from its code

@@ -3,11 +3,11 @@ Imports Publics.Share.WM.Util
 Partial Public Class frmEditData
     Inherits Publics.Share.Util.CommonForm
 
-    Public Enum FormType
+    Public Enum EditFormType
         ''' <summary>新規フォーム</summary>
-        FORM_TYPE_NEW
+        s_add
         ''' <summary>編集フォーム</summary>
-        FORM_TYPE_EDIT
+        s_edit
     End Enum
 
     ''' <summary>

@@ -88,6 +88,8 @@ Public Class frmMenu
             '年月の集計期準年月データを取得する。
             Dim st As Publics.Share.Util.Common.nengappi_status = New Publics.Share.Util.Common.nengappi_status
             Publics.Share.Util.Common.setComboBoxKijyunGengoData(cmbSeikyuGengo, False)
+            ' Mono raises no TextChanged for a DropDownList combo, so the year list is filled here too.
+            Publics.Share.Util.Common.setComboBoxKijyunNenData(cmbSeikyuNen, cmbSeikyuGengo.SelectedValue)
             ' Read the year only after the gengo combo is filled, since the year list is populated
             ' by the gengo TextChanged handler.
             st.gengo = cmbSeikyuGengo.SelectedValue
@@ -275,7 +277,7 @@ Public Class frmMenu
     ''' 元号選択時
     ''' </summary>
     Private Sub cmbSeikyuGen_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles cmbSeikyuGengo.TextChanged
+        Handles cmbSeikyuGengo.TextChanged, cmbSeikyuGengo.SelectedValueChanged
 
         Try
             ' While the combo is being data-bound, SelectedValue can briefly be the bound
@@ -301,7 +303,7 @@ Public Class frmMenu
     ''' 年選択時
     ''' </summary>
     Private Sub cmbSeikyuNen_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles cmbSeikyuNen.TextChanged
+        Handles cmbSeikyuNen.TextChanged, cmbSeikyuNen.SelectedValueChanged
 
         Try
             ' Same transient DataRowView guard as the gengo handler. Each real year change
@@ -395,7 +397,7 @@ Public Class frmMenu
 
         Dim st As Publics.Share.Util.Common.nengappi_status = New Publics.Share.Util.Common.nengappi_status
         ' Clear earlier messages so only the result of this validation is shown.
-        Me.rtbMessage.Lines = Nothing
+        Me.rtbMessage.Lines = {}
         st.gengo = CStr(cmbSeikyuGengo.SelectedValue)
         st.year = CStr(cmbSeikyuNen.SelectedValue)
         st.month = CStr(cmbSeikyuTuki.SelectedValue)

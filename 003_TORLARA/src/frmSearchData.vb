@@ -144,7 +144,7 @@ Public Class frmSearchData
             Dim chkObj As New Publics.Share.Util.FormatCheckMod.err_check_object
             Dim nowerr As New Publics.Share.Util.CommErr.err_object
 
-            rtbMessage.Lines = Nothing
+            rtbMessage.Lines = {}
 
             ' Built before any check so the read and write failure messages can name the month on
             ' screen.
@@ -185,7 +185,7 @@ Public Class frmSearchData
                              "_2.csv"
             ' A missing file also clears any earlier result so stale rows are not shown under the
             ' new month.
-            If File.Exists(RezeptFilePath) = False Then
+            If CheckFileExist(RezeptFilePath) = False Then
                 Dim strKenName As String = cmbSeikyuGengo.Text & _
                                             cmbSeikyuNen.Text & "年" & _
                                             cmbSeikyuTuki.Text & "月"
@@ -341,7 +341,7 @@ Public Class frmSearchData
 
             Me.Cursor = Cursors.WaitCursor
 
-            rtbMessage.Lines = Nothing
+            rtbMessage.Lines = {}
 
             Dim insertDataForm As New frmEditData
             '連携パラメータの設定-----------------------------------------
@@ -404,7 +404,7 @@ Public Class frmSearchData
         logs.MsgLog("MWMA0005I", msgArray, "")
 
         Try
-            rtbMessage.Lines = Nothing
+            rtbMessage.Lines = {}
 
             ' Releases the Shared data so it does not survive into the next opening of this
             ' screen.
@@ -444,7 +444,7 @@ Public Class frmSearchData
         Me.btnPrint.Enabled = False
 
         Try
-            rtbMessage.Lines = Nothing
+            rtbMessage.Lines = {}
 
             Dim report As New rptRezeptList
 
@@ -496,7 +496,7 @@ Public Class frmSearchData
 
             report = Nothing
             ' The PDF is opened through its file association.
-            If System.IO.File.Exists(outputFileName) Then
+            If CheckFileExist(outputFileName) Then
                 'PDFファイルを開く（Adobe Readerが必要）
                 Dim si As New ProcessStartInfo
                 Dim pr As New Process
@@ -540,7 +540,7 @@ Public Class frmSearchData
             Dim chkObj As New Publics.Share.Util.FormatCheckMod.err_check_object
             Dim nowerr As New Publics.Share.Util.CommErr.err_object
 
-            rtbMessage.Lines = Nothing
+            rtbMessage.Lines = {}
 
             '選択された行
             Dim selRows As DataGridViewSelectedRowCollection = dgvKekka.SelectedRows
@@ -618,7 +618,7 @@ Public Class frmSearchData
     ''' <summary>
     ''' 年号コンボボックス変更時の処理
     ''' </summary>
-    Private Sub cmbSeikyuGengo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeikyuGengo.TextChanged
+    Private Sub cmbSeikyuGengo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeikyuGengo.TextChanged, cmbSeikyuGengo.SelectedValueChanged
 
         Try
 
@@ -638,7 +638,7 @@ Public Class frmSearchData
 
     End Sub
 
-    Private Sub cmbSeikyuNen_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeikyuNen.TextChanged
+    Private Sub cmbSeikyuNen_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeikyuNen.TextChanged, cmbSeikyuNen.SelectedValueChanged
 
         Try
 
@@ -859,7 +859,7 @@ Public Class frmSearchData
             logs.DebugMsgLog("MWMA0001D", msgArray, "")
 
             Dim rtn As Boolean = True
-            rtbMessage.Lines = Nothing
+            rtbMessage.Lines = {}
 
             Dim checkInput As New List(Of String)
             Dim selectCD As New List(Of Common.codeProparties)
@@ -955,7 +955,7 @@ Public Class frmSearchData
             lblHitKensu.Text = DEFUALT_SEARCH_COUNT_ZERO
 
             ' メッセージ クリア
-            rtbMessage.Lines = Nothing
+            rtbMessage.Lines = {}
             ' Stays disabled until a search fills the grid again.
             btnPrint.Enabled = False
             logs.DebugMsgLog("MWMA0002D", msgArray, "")

@@ -1,0 +1,84 @@
+Imports System.IO
+Imports System.Threading
+Imports Publics.Share.Util
+Imports Publics.Share.WM.Util
+
+''' <summary>Job 1 (start and menu) and job 9 (exit).</summary>
+Public Class StartTests
+
+    Friend Shared Sub WriteFacilityFile()
+        Ui.WriteSjis("medical/FWBA002.csv", File.ReadAllLines("template/FWBA002.csv", Common.ENCODING)(0), "13,1234567,1,0021312345,テスト産院")
+    End Sub
+
+    <Fact>
+    Public Sub StartWithFacilityFileShowsMenuAndExitLogsTheEnd()
+        WriteFacilityFile()
+        Dim menu As frmMenu = Nothing
+        Ui.Run(Sub()
+                   menu = New frmMenu()
+                   menu.Show()
+               End Sub)
+        Assert.Empty(Ui.Messages)
+        Assert.Empty(Ui.Dialogs)
+        Assert.Equal("テスト産院", CommWMInfo.IryoKikanName)
+        Assert.Equal("1234567", CommWMInfo.IryoKikanCd)
+        Assert.Equal("医科", CommWMInfo.KabetsuName)
+        Assert.Equal("東京都", CommWMInfo.TodofukenName)
+        Assert.Equal("令和", menu.cmbSeikyuGengo.Text)
+        Assert.Equal(Common.getDefaultYear(), menu.cmbSeikyuNen.SelectedValue)
+        Assert.NotEqual("", menu.cmbSeikyuTuki.SelectedValue)
+        Assert.StartsWith("お問い合わせ先", menu.txtToiawase.Text)
+        Assert.True(menu.btnNewEntry.Enabled AndAlso menu.btnSearch.Enabled AndAlso menu.btnMakeFile.Enabled)
+        Assert.Contains("MWMA0001I：", Ui.TodaysLog())
+        Assert.Contains("MWMA0003I：" & menu.Text, Ui.TodaysLog())
+
+        Ui.Run(Sub() menu.btnFinish.PerformClick())
+        Dim log As String = Ui.TodaysLog()
+        Assert.True(menu.IsDisposed)
+        Assert.True(log.LastIndexOf("MWMA0004I：" & menu.Text) < log.LastIndexOf("MWMA0002I："))
+    End Sub
+
+    <Fact>
+    Public Sub StartWithoutFacilityFileOpensRegistrationAndKeepsEntryDisabled()
+        File.Delete("medical/FWBA002.csv")
+        Dim menu As frmMenu = Nothing
+        Ui.Run(Sub()
+                   menu = New frmMenu()
+                   menu.Show()
+               End Sub)
+        Assert.Equal({Message.GetMessage("MWMA0010I").MsgVal}, Ui.Messages)
+        Assert.Equal({"frmMedicalInfo"}, Ui.Dialogs)
+        Assert.False(menu.btnNewEntry.Enabled OrElse menu.btnSearch.Enabled OrElse menu.btnMakeFile.Enabled)
+        Assert.True(menu.btnMedicalInfo.Enabled)
+        Assert.Equal("MWMA0010I：" & Message.GetMessage("MWMA0010I").MsgVal, menu.rtbMessage.Text)
+        Ui.Run(Sub() menu.Close())
+    End Sub
+
+    <Fact>
+    Public Sub SecondMenuWhileTheFirstRunsWarnsAndCloses()
+        WriteFacilityFile()
+        Dim first As frmMenu = Nothing
+        Ui.Run(Sub()
+                   first = New frmMenu()
+                   first.Show()
+               End Sub)
+        ' Under Mono a named mutex is not shared between processes, so the second copy is started
+        ' on another thread of this process.
+        Dim second As frmMenu = Nothing
+        Dim copy As New Thread(Sub()
+                                   Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                   AddHandler timer.Tick, AddressOf Ui.AnswerDialogs
+                                   timer.Start()
+                                   second = New frmMenu()
+                                   second.Show()
+                                   timer.Dispose()
+                               End Sub)
+        copy.SetApartmentState(ApartmentState.STA)
+        copy.Start()
+        Assert.True(copy.Join(30000))
+        Assert.Equal({Message.GetMessage("MWMA0005W").MsgVal}, Ui.Messages)
+        Assert.True(second.IsDisposed OrElse Not second.Visible)
+        Ui.Run(Sub() first.Close())
+    End Sub
+
+End Class

@@ -1,0 +1,92 @@
+Imports System.Collections.Concurrent
+Imports System.IO
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's forms on one long-lived UI thread, as the program does, and answers the
+''' message boxes and dialogs that its code opens while a test runs.
+''' </summary>
+Friend Module Ui
+
+    ''' <summary>Texts of the message boxes shown during the last Run, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The button each message box gets: OK unless the test says otherwise.</summary>
+    Public Answer As DialogResult = DialogResult.OK
+    ''' <summary>Names of the other modal forms opened during the last Run.</summary>
+    Public ReadOnly Dialogs As New List(Of String)
+    ''' <summary>Called with each such form; without a handler the form is closed.</summary>
+    Public OnDialog As Action(Of Form)
+
+    Private ReadOnly work As New BlockingCollection(Of Action)
+    Private ReadOnly handled As New HashSet(Of Form)
+    Private uiThread As Thread
+
+    ''' <summary>Runs the action on the UI thread and waits for it.</summary>
+    Public Sub Run(ByVal action As Action)
+        SyncLock work
+            If uiThread Is Nothing Then
+                uiThread = New Thread(AddressOf [Loop])
+                uiThread.IsBackground = True
+                uiThread.SetApartmentState(ApartmentState.STA)
+                uiThread.Start()
+            End If
+        End SyncLock
+        Messages.Clear()
+        Dialogs.Clear()
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Using done As New ManualResetEventSlim()
+            work.Add(Sub()
+                         Try
+                             action()
+                             Application.DoEvents()
+                         Catch ex As Exception
+                             failure = ExceptionDispatchInfo.Capture(ex)
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
+        Answer = DialogResult.OK
+        OnDialog = Nothing
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    Private Sub [Loop]()
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, AddressOf AnswerDialogs
+        timer.Start()
+        For Each action As Action In work.GetConsumingEnumerable()
+            action()
+        Next
+    End Sub
+
+    Public Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not form.Visible OrElse handled.Contains(form) Then Continue For
+            If form.GetType().Name = "MessageBoxForm" Then
+                handled.Add(form)
+                Messages.Add(CStr(form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)))
+                form.DialogResult = Answer
+            ElseIf form.Modal Then
+                handled.Add(form)
+                Dialogs.Add(form.Name)
+                If OnDialog Is Nothing Then form.Close() Else OnDialog(form)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Writes a file in Shift-JIS, as the program's own files are.</summary>
+    Public Sub WriteSjis(ByVal path As String, ByVal ParamArray lines As String())
+        Directory.CreateDirectory(System.IO.Path.GetDirectoryName(path))
+        File.WriteAllLines(path, lines, Publics.Share.Util.Common.ENCODING)
+    End Sub
+
+    ''' <summary>Today's log file of the program.</summary>
+    Public Function TodaysLog() As String
+        Dim logPath As String = System.IO.Path.Combine("log", Now.ToString("yyyyMM"), Now.ToString("yyyyMMdd") & "_WM.log")
+        Return If(File.Exists(logPath), File.ReadAllText(logPath, Publics.Share.Util.Common.ENCODING), "")
+    End Function
+
+End Module
