@@ -16,7 +16,7 @@ Public Class StartTests
         Dim menu As frmMenu = Nothing
         Ui.Run(Sub()
                    menu = New frmMenu()
-                   menu.Show()
+                   Ui.Open(menu)
                End Sub)
         Assert.Empty(Ui.Messages)
         Assert.Empty(Ui.Dialogs)
@@ -44,7 +44,7 @@ Public Class StartTests
         Dim menu As frmMenu = Nothing
         Ui.Run(Sub()
                    menu = New frmMenu()
-                   menu.Show()
+                   Ui.Open(menu)
                End Sub)
         Assert.Equal({Message.GetMessage("MWMA0010I").MsgVal}, Ui.Messages)
         Assert.Equal({"frmMedicalInfo"}, Ui.Dialogs)
@@ -60,7 +60,7 @@ Public Class StartTests
         Dim first As frmMenu = Nothing
         Ui.Run(Sub()
                    first = New frmMenu()
-                   first.Show()
+                   Ui.Open(first)
                End Sub)
         ' Under Mono a named mutex is not shared between processes, so the second copy is started
         ' on another thread of this process.
@@ -70,7 +70,7 @@ Public Class StartTests
                                    AddHandler timer.Tick, AddressOf Ui.AnswerDialogs
                                    timer.Start()
                                    second = New frmMenu()
-                                   second.Show()
+                                   Ui.Open(second)
                                    timer.Dispose()
                                End Sub)
         copy.SetApartmentState(ApartmentState.STA)

@@ -46,7 +46,7 @@ Friend Module Ui
                              done.Set()
                          End Try
                      End Sub)
-            done.Wait()
+            If Not done.Wait(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("The form did not come back within a minute.")
         End Using
         Answer = DialogResult.OK
         OnDialog = Nothing
@@ -72,9 +72,24 @@ Friend Module Ui
             ElseIf form.Modal Then
                 handled.Add(form)
                 Dialogs.Add(form.Name)
-                If OnDialog Is Nothing Then form.Close() Else OnDialog(form)
+                ' Run after this tick, so that message boxes the handler opens are answered too.
+                Dim handler As Action(Of Form) = If(OnDialog, Sub(f) f.Close())
+                form.BeginInvoke(handler, form)
             End If
         Next
+    End Sub
+
+    ''' <summary>Shows the form and waits until its Load has run, as Mono loads it once it is mapped.</summary>
+    Public Sub Open(ByVal form As Form)
+        Dim loaded As Boolean = False
+        AddHandler form.Load, Sub() loaded = True
+        form.Show()
+        Dim until As Date = Now.AddSeconds(30)
+        While Not loaded AndAlso Now < until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+        Application.DoEvents()
     End Sub
 
     ''' <summary>Writes a file in Shift-JIS, as the program's own files are.</summary>

@@ -39,7 +39,7 @@ Public Class CommErr
         Dim checkObject As SeikyuDataCheckObject = New SeikyuDataCheckObject
         Dim err_check_object As FormatCheckMod.err_check_object = New FormatCheckMod.err_check_object
         'ｸﾗｽにチェックオブジェクトをセット
-        Dim controlMenber As System.Windows.Forms.Form.ControlCollection
+        Dim controlMenber As System.Windows.Forms.Control.ControlCollection
         controlMenber = form.Controls
         Dim enableOB As Control = New Control
         Dim cMenberSub As System.Windows.Forms.Control.ControlCollection
@@ -227,7 +227,7 @@ Public Class CommErr
             errObjectId = errObjectList.errObjectIdList(i).ToString
 
             Dim enableOB As Control = New Control
-            Dim cMenber As System.Windows.Forms.Form.ControlCollection
+            Dim cMenber As System.Windows.Forms.Control.ControlCollection
             cMenber = form.Controls
 
             setErrorBackColor(cMenber, errObjectId)
@@ -265,7 +265,7 @@ Public Class CommErr
             For j As Integer = 0 To errObjectList(i).errObjectIdList.Count - 1
                 errObjectId = errObjectList(i).errObjectIdList(j).ToString
                 Dim enableOB As Control = New Control
-                Dim cMenber As System.Windows.Forms.Form.ControlCollection
+                Dim cMenber As System.Windows.Forms.Control.ControlCollection
                 cMenber = form.Controls
                 setErrorBackColor(cMenber, errObjectId)
             Next
@@ -278,7 +278,7 @@ Public Class CommErr
     ''' <param name="cMenber">form.controls</param>
     ''' <param name="errObjectId">項目個所が分かる項目ID</param>
     ''' <remarks></remarks>
-    Private Sub setErrorBackColor(cMenber As System.Windows.Forms.Form.ControlCollection, ByVal errObjectId As String)
+    Private Sub setErrorBackColor(cMenber As System.Windows.Forms.Control.ControlCollection, ByVal errObjectId As String)
         'エラー項目を取得
         Dim enableOB As New Control
         ' The search stops at the first control whose name matches. An ID with no matching control
@@ -329,7 +329,7 @@ Public Class CommErr
     ''' <remarks></remarks>
     Public Sub resetError(ByVal form As Control)
 
-        Dim cMenber As System.Windows.Forms.Form.ControlCollection
+        Dim cMenber As System.Windows.Forms.Control.ControlCollection
         cMenber = form.Controls
 
         resetErrorBackColor(cMenber)
@@ -340,7 +340,7 @@ Public Class CommErr
     ''' and any disabled control get SystemColors.Control, other enabled controls get
     ''' SystemColors.Window.
     ''' </summary>
-    Private Sub resetErrorBackColor(cMenber As System.Windows.Forms.Form.ControlCollection)
+    Private Sub resetErrorBackColor(cMenber As System.Windows.Forms.Control.ControlCollection)
         'エラー項目を取得
         Dim enableOB As New Control
         Dim cMenberSub As System.Windows.Forms.Control.ControlCollection
