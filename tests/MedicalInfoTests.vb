@@ -49,18 +49,23 @@ Public Class MedicalInfoTests
     <InlineData("13", "123456", "テスト産院", "MWMA0003E", "txtKikanCD")>
     <InlineData("14", "1234567", "テスト産院", "MWMA0303E", "txtBunbenKikancd")>
     Public Sub MistakesAreListedAndMarkedAndNothingIsSaved(ByVal fuken As String, ByVal code As String, ByVal name As String, ByVal messageId As String, ByVal field As String)
-        File.Delete("medical/FWBA002.csv")
-        Dim form As frmMedicalInfo = Nothing
-        Ui.Run(Sub()
-                   form = New frmMedicalInfo()
-                   Ui.Open(form)
-                   Fill(form, fuken, code, "1", "0021312345", name)
-                   form.btnKakutei.PerformClick()
-               End Sub)
-        Assert.StartsWith(messageId & "：", form.rtbMessage.Text)
-        Assert.Equal(Color.Pink, form.gpbKihon.Controls(field).BackColor)
-        Assert.False(File.Exists("medical/FWBA002.csv"))
-        Ui.Run(Sub() form.Close())
+        Dim menu As frmMenu = StartTests.OpenMenu()
+        Dim saved As Byte() = File.ReadAllBytes("medical/FWBA002.csv")
+        Dim shown As String = Nothing
+        Dim marked As Color
+        Ui.OnDialog = Sub(f)
+                          Dim info As frmMedicalInfo = DirectCast(f, frmMedicalInfo)
+                          Fill(info, fuken, code, "1", "0021312345", name)
+                          info.btnKakutei.PerformClick()
+                          shown = info.rtbMessage.Text
+                          marked = info.gpbKihon.Controls(field).BackColor
+                          info.btnBack.PerformClick()
+                      End Sub
+        Ui.Run(Sub() menu.btnMedicalInfo.PerformClick())
+        Assert.StartsWith(messageId & "：", shown)
+        Assert.Equal(Color.Pink, marked)
+        Assert.Equal(saved, File.ReadAllBytes("medical/FWBA002.csv"))
+        Ui.Run(Sub() menu.Close())
     End Sub
 
 End Class

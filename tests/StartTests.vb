@@ -10,6 +10,17 @@ Public Class StartTests
         Ui.WriteSjis("medical/FWBA002.csv", File.ReadAllLines("template/FWBA002.csv", Common.ENCODING)(0), "13,1234567,1,0021312345,テスト産院")
     End Sub
 
+    ''' <summary>Starts the menu with the facility file, as a registered clinic does.</summary>
+    Friend Shared Function OpenMenu() As frmMenu
+        WriteFacilityFile()
+        Dim menu As frmMenu = Nothing
+        Ui.Run(Sub()
+                   menu = New frmMenu()
+                   Ui.Open(menu)
+               End Sub)
+        Return menu
+    End Function
+
     <Fact>
     Public Sub StartWithFacilityFileShowsMenuAndExitLogsTheEnd()
         WriteFacilityFile()

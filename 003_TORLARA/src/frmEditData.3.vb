@@ -402,7 +402,7 @@ Partial Public Class frmEditData
                     Throw New Exception(strFileDirectory & ":フォルダの作成に失敗しました。")
                 End If
             End If
-            RezeptFilePath = strFileDirectory & "\\" & getRezeptFileName("") '请求数据文件
+            RezeptFilePath = strFileDirectory & "\" & getRezeptFileName("") '请求数据文件
             If CheckFileExist(RezeptFilePath) = False Then
                 isContinuous = False
                 logs.DebugLog("InputData：" & outputString)
