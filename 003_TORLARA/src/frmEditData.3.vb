@@ -152,7 +152,8 @@ Partial Public Class frmEditData
             cmbSizanUm.SelectedValue = .Item("SHIZAN_UM")
 
             '出産数量
-            cmbShussanVol.SelectedValue = .Item("SHUSAN_SU")
+            ' SHUSAN_SU is an Int32 column; the combo's values are text, and Mono matches them only as text.
+            cmbShussanVol.SelectedValue = CStr(.Item("SHUSAN_SU"))
 
             '産科医療保証制度 
             '産科医療制度加入区分
