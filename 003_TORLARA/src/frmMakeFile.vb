@@ -463,7 +463,7 @@ Public Class frmMakeFile
     Private Sub setErrInfo(ByVal errMsgId As String, Optional ByVal errMessageSubs() As String = Nothing)
         Dim errObj As CommErr.err_object = New CommErr.err_object
         Dim checkObject As FormatCheckMod.err_check_object = New FormatCheckMod.err_check_object
-        checkObject.CheckId = Me.txtFolderPath.Text
+        checkObject.CheckId = Me.txtFolderPath.Name
         checkObject.CheckName = "保存フォルダ"
         checkObject.CheckValue = ""
 
