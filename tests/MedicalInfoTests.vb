@@ -45,17 +45,19 @@ Public Class MedicalInfoTests
     End Sub
 
     <Theory>
-    <InlineData("13", "1234567", "", "MWMA0001E", "txtKikanName")>
-    <InlineData("13", "123456", "テスト産院", "MWMA0003E", "txtKikanCD")>
-    <InlineData("14", "1234567", "テスト産院", "MWMA0303E", "txtBunbenKikancd")>
-    Public Sub MistakesAreListedAndMarkedAndNothingIsSaved(ByVal fuken As String, ByVal code As String, ByVal name As String, ByVal messageId As String, ByVal field As String)
+    <InlineData("13", "1234567", "0021312345", "", "MWMA0001E", "txtKikanName")>
+    <InlineData("13", "123456", "0021312345", "テスト産院", "MWMA0003E", "txtKikanCD")>
+    <InlineData("13", "1234567", "0121312345", "テスト産院", "MWMA0301E", "txtBunbenKikancd")>
+    <InlineData("13", "1234567", "0041312345", "テスト産院", "MWMA0302E", "txtBunbenKikancd")>
+    <InlineData("14", "1234567", "0021312345", "テスト産院", "MWMA0303E", "txtBunbenKikancd")>
+    Public Sub MistakesAreListedAndMarkedAndNothingIsSaved(ByVal fuken As String, ByVal code As String, ByVal number As String, ByVal name As String, ByVal messageId As String, ByVal field As String)
         Dim menu As frmMenu = StartTests.OpenMenu()
         Dim saved As Byte() = File.ReadAllBytes("medical/FWBA002.csv")
         Dim shown As String = Nothing
         Dim marked As Color
         Ui.OnDialog = Sub(f)
                           Dim info As frmMedicalInfo = DirectCast(f, frmMedicalInfo)
-                          Fill(info, fuken, code, "1", "0021312345", name)
+                          Fill(info, fuken, code, "1", number, name)
                           info.btnKakutei.PerformClick()
                           shown = info.rtbMessage.Text
                           marked = info.gpbKihon.Controls(field).BackColor
