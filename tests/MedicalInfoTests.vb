@@ -15,12 +15,7 @@ Public Class MedicalInfoTests
 
     <Fact>
     Public Sub RegistrationOnFirstStartWritesTheFileAndEnablesTheMenu()
-        File.Delete("medical/FWBA002.csv")
-        Dim menu As frmMenu = Nothing
-        Ui.Run(Sub()
-                   menu = New frmMenu()
-                   Ui.Open(menu)
-               End Sub)
+        Dim menu As frmMenu = StartTests.OpenMenu(False)
         Ui.OnDialog = Sub(f)
                           Fill(DirectCast(f, frmMedicalInfo), "13", "1234567", "1", "0021312345", "テスト産院")
                           DirectCast(f, frmMedicalInfo).btnKakutei.PerformClick()

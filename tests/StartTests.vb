@@ -11,8 +11,8 @@ Public Class StartTests
     End Sub
 
     ''' <summary>Starts the menu with the facility file, as a registered clinic does.</summary>
-    Friend Shared Function OpenMenu() As frmMenu
-        WriteFacilityFile()
+    Friend Shared Function OpenMenu(Optional ByVal registered As Boolean = True) As frmMenu
+        If registered Then WriteFacilityFile() Else File.Delete("medical/FWBA002.csv")
         Dim menu As frmMenu = Nothing
         Ui.Run(Sub()
                    menu = New frmMenu()
@@ -23,12 +23,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartWithFacilityFileShowsMenuAndExitLogsTheEnd()
-        WriteFacilityFile()
-        Dim menu As frmMenu = Nothing
-        Ui.Run(Sub()
-                   menu = New frmMenu()
-                   Ui.Open(menu)
-               End Sub)
+        Dim menu As frmMenu = OpenMenu()
         Assert.Empty(Ui.Messages)
         Assert.Empty(Ui.Dialogs)
         Assert.Equal("テスト産院", CommWMInfo.IryoKikanName)
@@ -51,12 +46,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartWithoutFacilityFileOpensRegistrationAndKeepsEntryDisabled()
-        File.Delete("medical/FWBA002.csv")
-        Dim menu As frmMenu = Nothing
-        Ui.Run(Sub()
-                   menu = New frmMenu()
-                   Ui.Open(menu)
-               End Sub)
+        Dim menu As frmMenu = OpenMenu(False)
         Assert.Equal({Message.GetMessage("MWMA0010I").MsgVal}, Ui.Messages)
         Assert.Equal({"frmMedicalInfo"}, Ui.Dialogs)
         Assert.False(menu.btnNewEntry.Enabled OrElse menu.btnSearch.Enabled OrElse menu.btnMakeFile.Enabled)
@@ -67,12 +57,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub SecondMenuWhileTheFirstRunsWarnsAndCloses()
-        WriteFacilityFile()
-        Dim first As frmMenu = Nothing
-        Ui.Run(Sub()
-                   first = New frmMenu()
-                   Ui.Open(first)
-               End Sub)
+        Dim first As frmMenu = OpenMenu()
         ' Under Mono a named mutex is not shared between processes, so the second copy is started
         ' on another thread of this process.
         Dim second As frmMenu = Nothing
