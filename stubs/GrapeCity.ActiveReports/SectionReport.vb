@@ -1,6 +1,7 @@
 ' Stand-in for GrapeCity ActiveReports (a report engine that no registry serves here): the section
 ' report, the document it renders into and the FetchData arguments. Only what the program calls.
 Imports System.Data
+Imports Layout = GrapeCity.ActiveReports.Document.SectionDocument
 
 Public Class SectionReport
 
@@ -38,8 +39,8 @@ Public Class SectionReport
         Dim index As Integer = 0
         Do
             Dim page As New List(Of Document.TextItem)
-            Dim top As Single = Document.Margin
-            Dim footerTop As Single = Document.PageHeight - Document.Margin - footer.Height
+            Dim top As Single = Layout.Margin
+            Dim footerTop As Single = Layout.PageHeight - Layout.Margin - footer.Height
             top = Print(header, page, top)
             While index < rows.Count AndAlso top + detail.Height <= footerTop
                 RaiseEvent FetchData(Me, New Document.Section.FetchEventArgs())
@@ -60,7 +61,7 @@ Public Class SectionReport
         section.OnFormat()
         For Each control As SectionReportModel.ARControl In section.Controls
             If Not String.IsNullOrEmpty(control.Text) Then
-                page.Add(New Document.TextItem With {.Left = Document.Margin + control.Left, .Top = top + control.Top, .Text = control.Text})
+                page.Add(New Document.TextItem With {.Left = Layout.Margin + control.Left, .Top = top + control.Top, .Text = control.Text})
             End If
         Next
         Return top + section.Height
