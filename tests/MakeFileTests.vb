@@ -29,8 +29,13 @@ Public Class MakeFileTests
                           saved = File.ReadAllLines("seikyu/" & month & "kokuho/11234567.UKE", Common.ENCODING)
                           Choose(form, "3")
                           shown.Add(String.Join("/", form.lblKensu.Text, form.lblSyusanSu.Text, form.lblDairiUketoriTotal.Text, form.txtFolderPath.Text, form.txtFileName.Text))
+                          form.btnHozon.PerformClick()
                           Choose(form, "4")
                           shown.Add(form.lblKensu.Text & "/" & form.btnHozon.Enabled & "/" & form.rtbMessage.Text)
+                          ' A claim for destination 4 is written as destination 1 in the control record.
+                          Ui.WriteSjis(rezept, claims.Concat({"4" & claims(1).Substring(1)}).ToArray())
+                          Choose(form, "4")
+                          form.btnHozon.PerformClick()
                           f.Close()
                       End Sub
         Ui.Run(Sub() menu.btnMakeFile.PerformClick())
@@ -43,7 +48,12 @@ Public Class MakeFileTests
                       "2,3,7121," & claims(0).Substring(2),
                       "2,4,7121," & claims(3).Substring(2),
                       "3,5"}, saved)
-        Assert.Equal({Message.GetMessage("MWMA0006I", {"請求データ（令和" & ym.Substring(1, 2) & "年" & ym.Substring(3, 2) & "月分）"}).MsgVal}, Ui.Messages)
+        Dim head As String = "," & ym & ",1311234567,0021312345,1,"
+        Assert.Equal({"1,3,1,0,2,1311234567,0021312345," & ym & ",", "2,2,7112" & head & "1,500000", "2,3,7122," & claims(2).Substring(2), "3,4"},
+                     File.ReadAllLines("seikyu/" & month & "kokuho25/31234567.UKE", Common.ENCODING))
+        Assert.Equal({"1,1,1,0,2,1311234567,0021312345," & ym & ",", "2,2,7112" & head & "1,500000", "2,3,7122," & claims(1).Substring(2), "3,4"},
+                     File.ReadAllLines("seikyu/" & month & "kikin25/31234567.UKE", Common.ENCODING))
+        Assert.Equal(Enumerable.Repeat(Message.GetMessage("MWMA0006I", {"請求データ（令和" & ym.Substring(1, 2) & "年" & ym.Substring(3, 2) & "月分）"}).MsgVal, 3), Ui.Messages)
         Ui.Run(Sub() menu.Close())
     End Sub
 
