@@ -21,12 +21,14 @@ Public Class MakeFileTests
         If Directory.Exists("seikyu") Then Directory.Delete("seikyu", True)
         Dim shown As New List(Of String)
         Dim saved As String() = Nothing
+        Dim savedText As String = Nothing
         Dim messages As New List(Of String)
         Ui.OnDialog = Sub(f)
                           Dim form As frmMakeFile = DirectCast(f, frmMakeFile)
                           shown.Add(String.Join("/", form.lblKensu.Text, form.lblSyusanSu.Text, form.lblDairiUketoriTotal.Text, form.txtFolderPath.Text, form.txtFileName.Text))
                           form.btnHozon.PerformClick()
                           saved = File.ReadAllLines("seikyu/" & month & "kokuho/11234567.UKE", Common.ENCODING)
+                          savedText = File.ReadAllText("seikyu/" & month & "kokuho/11234567.UKE", Common.ENCODING)
                           Choose(form, "3")
                           shown.Add(String.Join("/", form.lblKensu.Text, form.lblSyusanSu.Text, form.lblDairiUketoriTotal.Text, form.txtFolderPath.Text, form.txtFileName.Text))
                           form.btnHozon.PerformClick()
@@ -48,6 +50,8 @@ Public Class MakeFileTests
                       "2,3,7121," & claims(0).Substring(2),
                       "2,4,7121," & claims(3).Substring(2),
                       "3,5"}, saved)
+        ' Every record ends with CR LF, the footer included, on any platform.
+        Assert.Equal(String.Join(vbCrLf, saved) & vbCrLf, savedText)
         Dim head As String = "," & ym & ",1311234567,0021312345,1,"
         Assert.Equal({"1,3,1,0,2,1311234567,0021312345," & ym & ",", "2,2,7112" & head & "1,500000", "2,3,7122," & claims(2).Substring(2), "3,4"},
                      File.ReadAllLines("seikyu/" & month & "kokuho25/31234567.UKE", Common.ENCODING))

@@ -127,7 +127,7 @@ Public Class frmMakeFile
                 ' False means an existing file is replaced, not appended to. The lines come from
                 ' the list built when the screen loaded or the destination changed; the source
                 ' file is not read again here.
-                fs = New StreamWriter(filepath, False, Common.ENCODING)
+                fs = New StreamWriter(filepath, False, Common.ENCODING) With {.NewLine = vbCrLf}
                 Dim i As Integer
                 For i = 0 To seikyuFileOutputDataList.Count - 1
                     fs.WriteLine(seikyuFileOutputDataList(i))
