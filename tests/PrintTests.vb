@@ -18,21 +18,26 @@ Public Class PrintTests
     Public Sub PrintWritesTheListedClaimsWithTheHeader()
         Dim menu As frmMenu = SearchTests.OpenWithClaims()
         Dim texts As New List(Of String)
+        Dim messages As New List(Of String)
         Ui.OnDialog = Sub(f)
                           Dim form As frmSearchData = DirectCast(f, frmSearchData)
                           form.cmbBunbenKbn.SelectedValue = "1"
                           form.btnSearch.PerformClick()
                           form.btnPrint.PerformClick()
+                          messages.Add(form.rtbMessage.Text)
                           texts.Add(PdfText())
                           form.cmbBunbenKbn.SelectedValue = ""
                           form.txtHokenshaBangoFrom.Text = "100000"
                           form.txtHokenshaBangoTo.Text = "99999999"
                           form.btnSearch.PerformClick()
                           form.btnPrint.PerformClick()
+                          messages.Add(form.rtbMessage.Text)
                           texts.Add(PdfText())
                           f.Close()
                       End Sub
         Ui.Run(Sub() menu.btnSearch.PerformClick())
+        ' The PDF is handed to its association (xdg-open under Mono) without an error message.
+        Assert.Equal({"", ""}, messages)
         Dim lines As String() = texts(0).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Contains(Common.GetWareki_JDISP_YMD_S(Now.ToString("yyyyMMdd")).Replace("  ", " "), texts(0))
         Assert.Contains(Common.GetDISP_GYYMM(Common.GetWareki_CD(CommInfo.SeikyuNenGetu)).Replace("  ", " "), texts(0))

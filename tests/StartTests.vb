@@ -45,6 +45,17 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ContactLinkIsOpenedAndTheMenuKeepsRunning()
+        Dim menu As frmMenu = OpenMenu()
+        Dim link As String = Text.RegularExpressions.Regex.Match(menu.txtToiawase.Text, "https?://\S+").Value
+        Assert.NotEqual("", link)
+        ' Raised as the box raises it for a click on the link; the handler's failure reaches the test.
+        Ui.Run(Sub() GetType(RichTextBox).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu.txtToiawase, {New LinkClickedEventArgs(link)}))
+        Assert.False(menu.IsDisposed)
+        Ui.Run(Sub() menu.Close())
+    End Sub
+
+    <Fact>
     Public Sub StartWithoutFacilityFileOpensRegistrationAndKeepsEntryDisabled()
         Dim menu As frmMenu = OpenMenu(False)
         Assert.Equal({Message.GetMessage("MWMA0010I").MsgVal}, Ui.Messages)

@@ -432,7 +432,12 @@ Public Class frmMenu
     End Sub
 
     Private Sub txtToiawase_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles txtToiawase.LinkClicked
-        Process.Start(e.LinkText)
+        ' Mono opens no link through shell execute: on Unix xdg-open opens it.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & e.LinkText & """")
+        Else
+            Process.Start(e.LinkText)
+        End If
     End Sub
 
     '

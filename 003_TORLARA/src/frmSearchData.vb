@@ -504,6 +504,11 @@ Public Class frmSearchData
                     .FileName = outputFileName
                     .CreateNoWindow = False
                     .WindowStyle = ProcessWindowStyle.Normal
+                    ' Mono opens no document through shell execute: on Unix xdg-open opens it.
+                    If Environment.OSVersion.Platform = PlatformID.Unix Then
+                        .FileName = "xdg-open"
+                        .Arguments = """" & Path.GetFullPath(outputFileName.Replace("\", Path.DirectorySeparatorChar)) & """"
+                    End If
                 End With
                 pr.StartInfo = si
                 pr.Start()
