@@ -30,6 +30,45 @@ Public Class RuleTests
         Assert.Equal("昭和 60年 4月 1日", Common.GetDISP_GYYMMDD("3600401"))
         Assert.True(FormatCheckMod.isWaDate("19890107", "3"))
         Assert.False(FormatCheckMod.isWaDate("19890108", "3"))
+        Assert.Equal("20050401", Common.getAgeComeDate("19850401", "20"))
+    End Sub
+
+    <Fact>
+    Public Sub TodaysDateIsReadTheSameInAnyCulture()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Assert.Equal(Today.ToString("yyyyMMdd"), Common.GetSysYear() & Common.GetSysMonth() & Common.GetSysDay())
+            Assert.Equal(Today.ToString("yyyyMMdd"), Common.GetSysDate_yyyyMMdd())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub YearAndEraCombosListTheCurrentEraAndSelectTheGivenValue()
+        Dim years As New ComboBox With {.BindingContext = New BindingContext()}
+        Dim eras As New ComboBox With {.BindingContext = New BindingContext()}
+        Common.setComboBoxKijyunNenData(years)
+        Common.setComboBoxGengoData(eras, "5", "5", "5")
+        Assert.Contains(Common.getDefaultYear(), years.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r(0))))
+        Assert.Equal("5", eras.SelectedValue)
+    End Sub
+
+    <Fact>
+    Public Sub NumberBoxesFormatDigitsPastTheIntegerRangeOnLeave()
+        Dim leave As Reflection.MethodInfo = GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each box As TextBox In {New UserTextBox_NumOnly With {.Text = "12345678901"}, New UserTextBox_NumOnly_ForZero With {.Text = "12345678901"}}
+            leave.Invoke(box, {EventArgs.Empty})
+            Assert.Equal("12,345,678,901", box.Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub StatusBarShowsTheUserId()
+        Using bar As New UserStatusBar With {.UserId = "U001"}
+            Assert.Contains("U001", bar.Panels.Cast(Of StatusBarPanel)().Select(Function(p) p.Text))
+        End Using
     End Sub
 
     <Theory>
@@ -78,6 +117,13 @@ Public Class RuleTests
         Next
         Dim errors As List(Of CommErr.err_object) = ClericalWorkCheckMod.clericalWorkCheck(New List(Of CommErr.err_object), claim)
         Assert.Equal(messageIds, String.Join(",", errors.Select(Function(e) e.errMessageId)))
+    End Sub
+
+    <Fact>
+    Public Sub BlankAttachmentTypeIsReportedAsMissing()
+        Dim blank As New FormatCheckMod.err_check_object With {.CheckId = "txt", .CheckName = "添付種類", .CheckValue = ""}
+        Dim errors As List(Of CommErr.err_object) = ClericalWorkCheckMod.sokanCheck04(New List(Of CommErr.err_object), New List(Of FormatCheckMod.err_check_object) From {blank})
+        Assert.Equal("MWMA0204E", errors.Single().errMessageId)
     End Sub
 
 End Class

@@ -482,14 +482,13 @@ Public Module ClericalWorkCheckMod
                         ByVal checkObjectList As List(Of FormatCheckMod.err_check_object)) _
          As List(Of CommErr.err_object)
 
-        ' CInt runs outside any Try, so an empty or non-numeric value throws to the caller instead
-        ' of reporting MWMA0204E. Only text that converts to 0 is the failing case.
+        ' Val reads an empty or non-numeric value as 0, so it is reported as MWMA0204E too.
         Dim checkObject As FormatCheckMod.err_check_object = checkObjectList.Item(0)
         'エラー対象カラム名リスト（項目数分作成)
         Dim errTargetNames As New List(Of String)
         errTargetNames.Add(checkObject.CheckId)
 
-        If CInt(checkObject.CheckValue) = 0 Then
+        If Val(checkObject.CheckValue) = 0 Then
             'エラーメッセージ挿入用配列（項目数分作成)
             Dim errmsgHenkan() As String = {}
             'エラーの場合

@@ -96,6 +96,7 @@ Public Class ColorPanel
             '後始末 
             fb.Dispose()
             bb.Dispose()
+            sf.Dispose()
         End If
     End Sub
 End Class

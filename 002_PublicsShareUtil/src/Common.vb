@@ -1338,7 +1338,7 @@ Public Module Common
                 Dim intBirthMonth As Integer = Integer.Parse(sBirthday.Substring(4, 2))
                 Dim intBirthDay As Integer = Integer.Parse(sBirthday.Substring(6))
                 Dim age As Integer = Integer.Parse(sAge)
-                returnDate = intBirthYear + age & intBirthMonth & intBirthDay
+                returnDate = intBirthYear + age & intBirthMonth.ToString("00") & intBirthDay.ToString("00")
             End If
         Catch ex As Exception
             returnDate = ""
@@ -1521,20 +1521,19 @@ Public Module Common
     End Function
     Public Function GetSysDate_yyyyMMdd() As String
 
-        Return DateString.Replace("-", "")
+        Return Today.ToString("yyyyMMdd", CultureInfo.InvariantCulture)
 
     End Function
     Public Function GetSysYear() As String
 
-        ' Characters 0–3, 5–6 and 8–9 of DateString are taken as year, month and day.
-        Return DateString.Substring(0, 4)
+        Return Today.ToString("yyyy", CultureInfo.InvariantCulture)
 
     End Function
     Public Function GetSysMonth() As String
-        Return DateString.Substring(5, 2)
+        Return Today.ToString("MM", CultureInfo.InvariantCulture)
     End Function
     Public Function GetSysDay() As String
-        Return DateString.Substring(8, 2)
+        Return Today.ToString("dd", CultureInfo.InvariantCulture)
     End Function
 
     Public Function MidB(ByVal str As String, ByVal Start As Int32, Optional ByVal Length As Int32 = 0) As String
@@ -1898,19 +1897,19 @@ Public Module Common
     ''' <param name="maxGengo">・・・</param>
     ''' <remarks></remarks>
     Public Sub setComboBoxGengoData(ByVal comboBox As ComboBox, ByVal minGengo As String, ByVal maxGengo As String, ByVal defaultValue As String)
-        Dim calture As JapaneseCalendar = getFormatInfo().Calendar
         setComboBoxGengoData(comboBox, minGengo, maxGengo, False)
-        comboBox.SelectedValue = GetJGengo(calture.GetEra(Now))
+        comboBox.SelectedValue = defaultValue
 
     End Sub
     ''' <summary>
     ''' 基準日年の設定
     ''' </summary>
     ''' <param name="comboBox">設定するコンボボックス</param>
-    ''' <param name="kijyunZouGen">システム日年に対する過去・未来時の増減（-1で1年前 0：システム日年  1で来年）</param>
+    ''' <param name="kijyunZouGen">表示する年の元号（0：システム日の元号）</param>
     ''' <remarks></remarks>
     Public Sub setComboBoxKijyunNenData(ByVal comboBox As ComboBox, Optional ByVal kijyunZouGen As Integer = 0)
 
+        If kijyunZouGen = 0 Then kijyunZouGen = getFormatInfo().Calendar.GetEra(Now)
         comboBox.Refresh()
         comboBox.DataSource = getKijyunNenComboData(kijyunZouGen)
         comboBox.ValueMember = COLUM_VALUE
@@ -1957,7 +1956,7 @@ Public Module Common
             kijyunZouGen = 1
             defaultYear = ZERO_SUPRESS((Integer.Parse(defaultYear) + kijyunZouGen).ToString, 2)
         End If
-        setComboBoxKijyunNenData(comboBox, kijyunZouGen)
+        setComboBoxKijyunNenData(comboBox)
         comboBox.SelectedValue = defaultYear
 
     End Sub
@@ -3366,11 +3365,14 @@ Public Module Common
                         End With
                     End If
                 Next
+                regkeyJP.Close()
 
             Next
 
         Catch ex As Exception
             retKeyJPName = "情報が取得できませんでした。"
+        Finally
+            If regkey IsNot Nothing Then regkey.Close()
         End Try
 
         Return "【.Net Framework】" & retKeyJPName

@@ -35,8 +35,8 @@ Public Class Message
     ''' <remarks></remarks>
     Public Shared Sub GetMsgInf()
 
-        ' htMsg is set before any reading, so after a failed load it is no longer Nothing and
-        ' GetMessage will not load again.
+        ' htMsg is set before any reading and set back to Nothing when the load fails, so the
+        ' next GetMessage loads again.
         htMsg = New Hashtable
 
         Try
@@ -65,6 +65,7 @@ Public Class Message
 
         Catch ex As Exception
             ' Any failure, including a missing file, is replaced by this one message.
+            htMsg = Nothing
             Throw New Exception("メッセージファイルの読込に失敗しました。")
         End Try
 
@@ -93,11 +94,11 @@ Public Class Message
         End If
 
         ' MsgSub is the number of values expected. REPLACEMARK holds only four marks, ｛0｝ to ｛3｝.
-        If strSub.Length = srtInf.MsgSub Then
+        If Not IsNothing(strSub) AndAlso strSub.Length = srtInf.MsgSub Then
 
             '/// <summary>文字列の置き換え</summary>
             For i As Integer = 0 To strSub.Length - 1
-                srtInf.MsgVal = Regex.Replace(srtInf.MsgVal, REPLACEMARK(i), strSub(i))
+                srtInf.MsgVal = srtInf.MsgVal.Replace(REPLACEMARK(i), strSub(i))
             Next
             '/// <summary>戻り値の設定</summary>
             Return srtInf

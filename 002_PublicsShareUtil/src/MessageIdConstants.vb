@@ -44,7 +44,7 @@ Public Class MessageIdConstants
     Public Const MIN_LENGTH_BYTE_ERROR_MESSAGE_ID As String = "MWMA0029E"
     'Error
     Public Const SOKAN_01_ERROR_MESSAGE_ID As String = "MWMA0201E"
-    Public Const SOKAN_02_ERROR_MESSAGE_ID As String = "MWMA0201E"
+    Public Const SOKAN_02_ERROR_MESSAGE_ID As String = "MWMA0202E"
     Public Const SOKAN_03_ERROR_MESSAGE_ID As String = "MWMA0203E"
     Public Const SOKAN_04_ERROR_MESSAGE_ID As String = "MWMA0204E"
     Public Const SOKAN_05_ERROR_MESSAGE_ID As String = "MWMA0205E"

@@ -26,7 +26,7 @@ Public Class UserStatusBar
         CurrentTimePanel.AutoSize = StatusBarPanelAutoSize.Spring
         CurrentTimePanel.Text = ""
         CurrentTimePanel.Alignment = HorizontalAlignment.Right
-        Me.Panels.AddRange(New StatusBarPanel() {CurrentTimePanel})
+        Me.Panels.AddRange(New StatusBarPanel() {UserIdPanel, CurrentTimePanel})
         ' One-second ticks keep the seconds of the clock current.
         UpdateTimer.Interval = 1000
         UpdateTimer.Enabled = True
@@ -160,6 +160,11 @@ Public Class UserStatusBar
         Me.SizingGrip = False
     End Sub
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then UpdateTimer.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private Sub UserStatusBar_DrawItem(ByVal sender As Object, ByVal sbdevent As System.Windows.Forms.StatusBarDrawItemEventArgs) Handles MyBase.DrawItem
         Dim backColorBrush As System.Drawing.Brush
         backColorBrush = Nothing
@@ -169,7 +174,7 @@ Public Class UserStatusBar
         boldFont = New System.Drawing.Font("ＭＳ ゴシック", CSng(9.75), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         normalFont = New System.Drawing.Font("ＭＳ ゴシック", CSng(9.75), System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         DrawFont = boldFont
-        Dim _BackGroundColor2, _FontColor2 As System.Drawing.Color
+        Dim _BackGroundColor2 As System.Drawing.Color = _BackGroundColor, _FontColor2 As System.Drawing.Color = _FontColor
 
         Try
             Dim sfStringFormat As New System.Drawing.StringFormat
@@ -179,10 +184,13 @@ Public Class UserStatusBar
             grayBrush = New System.Drawing.SolidBrush(_FontColor2)
             backColorBrush = New System.Drawing.SolidBrush(_BackGroundColor2)
             sbdevent.Graphics.DrawString(sbdevent.Panel.Text, DrawFont, grayBrush, New System.Drawing.RectangleF(sbdevent.Bounds.X, sbdevent.Bounds.Y, sbdevent.Bounds.Width, sbdevent.Bounds.Height), sfStringFormat)
+            sfStringFormat.Dispose()
         Catch
         Finally
             ' This also runs when drawing throws, since the Catch swallows the error. Each brush
-            ' is disposed only if it was created.
+            ' is disposed only if it was created; the fonts always are.
+            boldFont.Dispose()
+            normalFont.Dispose()
             If grayBrush IsNot Nothing Then
                 grayBrush.Dispose()
             End If
@@ -196,9 +204,9 @@ Public Class UserStatusBar
     Private Sub UserStatusBar_Invalidated(ByVal sender As Object, ByVal e As System.Windows.Forms.InvalidateEventArgs) Handles MyBase.Invalidated
         ' Every invalidation replaces the user ID panel text with CommInfo.UserID, so a value set
         ' through UserId lasts only until the next repaint.
-        UserIdPanel.Text = CommInfo.UserID
         ' Under Mono every assignment to a panel's Text invalidates the bar again, so only a
-        ' changed time is assigned.
+        ' changed user ID or time is assigned.
+        If UserIdPanel.Text <> CommInfo.UserID Then UserIdPanel.Text = CommInfo.UserID
         Dim currentTimeText As String = Now.ToString("yyyy/MM/dd HH:mm:ss ")
         If CurrentTime <> currentTimeText Then CurrentTime = currentTimeText
     End Sub

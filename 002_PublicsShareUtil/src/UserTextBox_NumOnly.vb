@@ -185,8 +185,8 @@ Public Class UserTextBox_NumOnly
     Private Sub UserTextBox_NumOnly_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
         m_Value = Me.Text
         If (IsNumeric(m_Value)) Then
-            ' Text has no commas after GotFocus, so CInt sees plain digits.
-            Me.Text = Format(CInt(Me.Text), KANMA_FORMAT)
+            ' Text has no commas after GotFocus, so CDec sees plain digits.
+            Me.Text = Format(CDec(Me.Text), KANMA_FORMAT)
         End If
         ' After formatting, zero reads "0". It is blanked in both Text and Value.
         If (Me.Text = "0") Then

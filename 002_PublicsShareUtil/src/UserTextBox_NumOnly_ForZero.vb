@@ -180,7 +180,7 @@ Public Class UserTextBox_NumOnly_ForZero
         m_Value = Me.Text
         If (IsNumeric(m_Value)) Then
             ' Unlike UserTextBox_NumOnly, a 0 is kept and shown as "0".
-            Me.Text = Format(CInt(Me.Text), KANMA_FORMAT)
+            Me.Text = Format(CDec(Me.Text), KANMA_FORMAT)
         End If
         Me.SelectionStart = Me.Text.Length
     End Sub
