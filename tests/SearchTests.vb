@@ -89,6 +89,45 @@ Public Class SearchTests
         Ui.Run(Sub() menu.Close())
     End Sub
 
+    <Fact>
+    Public Sub BlankNumberFieldsLoadAndAFailedReadEmptiesTheGrid()
+        Dim menu As frmMenu = OpenWithClaims()
+        Dim shown As String = Nothing
+        Dim rows As New List(Of Integer)
+        Dim edited As String = Nothing
+        OnSearchScreen(menu, Sub(form)
+                                 form.btnSearch.PerformClick()
+                                 Dim fields As String() = FileLines()(0).Split(","c)
+                                 Dim month As Integer = form.cmbSeikyuTuki.SelectedIndex
+                                 form.cmbSeikyuTuki.SelectedIndex = If(month = 1, 2, 1)
+                                 form.btnSearch.PerformClick()
+                                 Dim otherMonth As String = frmSearchData.RezeptFilePath.Replace("\", "/")
+                                 fields(12) = ""
+                                 Ui.WriteSjis(otherMonth, String.Join(",", fields))
+                                 form.btnSearch.PerformClick()
+                                 rows.Add(form.dgvKekka.Rows.Count)
+                                 form.dgvKekka.Rows(0).Selected = True
+                                 form.btnChange.PerformClick()
+                                 form.cmbSeikyuTuki.SelectedIndex = month
+                                 form.btnSearch.PerformClick()
+                                 rows.Add(form.dgvKekka.Rows.Count)
+                                 fields(12) = "39週"
+                                 Ui.WriteSjis(otherMonth, String.Join(",", fields))
+                                 form.cmbSeikyuTuki.SelectedIndex = If(month = 1, 2, 1)
+                                 form.btnSearch.PerformClick()
+                                 rows.Add(form.dgvKekka.Rows.Count)
+                                 shown = form.rtbMessage.Text
+                             End Sub,
+                             Sub(edit)
+                                 edited = edit.rtbMessage.Text & "/" & edit.txtZaitaiShu.Text & "/" & edit.txtSeinenYear.Text
+                                 edit.Close()
+                             End Sub)
+        Assert.Equal({1, 3, 0}, rows)
+        Assert.Equal("//2", edited)
+        Assert.StartsWith("MWMA0104E：", shown)
+        Ui.Run(Sub() menu.Close())
+    End Sub
+
     Private Shared Function FileLines() As String()
         Return File.ReadAllLines(frmSearchData.RezeptFilePath.Replace("\", "/"), Common.ENCODING)
     End Function

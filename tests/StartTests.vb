@@ -56,6 +56,16 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub UnhandledExceptionIsLoggedWithItsDetail()
+        Dim appType As Type = GetType(frmMenu).Assembly.GetType("TORLARA.My.MyApplication")
+        Dim app As Object = Activator.CreateInstance(appType, True)
+        Dim failure As New InvalidOperationException("集計できません")
+        Ui.Run(Sub() appType.GetMethod("Application_UnhandledException", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, {Nothing, New ApplicationServices.UnhandledExceptionEventArgs(False, failure)}))
+        Assert.Single(Ui.Messages)
+        Assert.Contains("System.InvalidOperationException: 集計できません", Ui.TodaysLog())
+    End Sub
+
+    <Fact>
     Public Sub StartWithoutFacilityFileOpensRegistrationAndKeepsEntryDisabled()
         Dim menu As frmMenu = OpenMenu(False)
         Assert.Equal({Message.GetMessage("MWMA0010I").MsgVal}, Ui.Messages)

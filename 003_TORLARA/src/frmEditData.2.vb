@@ -291,10 +291,14 @@ Partial Public Class frmEditData
         Catch ex As WMException
             'ログ出力
             ex.OutputErrInfo(rtbMessage)
+            Me.Cursor = Cursors.Default
+            btnUpdate.Enabled = True
         Catch ex As Exception
             'ログ出力
             Dim wmex As New WMException(ex, "")
             wmex.OutputErrInfo(rtbMessage)
+            Me.Cursor = Cursors.Default
+            btnUpdate.Enabled = True
 
         End Try
     End Sub

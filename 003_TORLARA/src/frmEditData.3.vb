@@ -130,7 +130,7 @@ Partial Public Class frmEditData
             txtNinpuSimei.Text = .Item("NINPU_SIMEI")
 
             '在胎週数日数
-            txtZaitaiShu.Value = .Item("ZAITAI_SHUSU")
+            txtZaitaiShu.Value = .Item("ZAITAI_SHUSU").ToString
 
             '生年月日
             dtmWork = SetWareki_CD_YMD_Status(.Item("SEINEN_YMD"))
@@ -152,14 +152,15 @@ Partial Public Class frmEditData
             cmbSizanUm.SelectedValue = .Item("SHIZAN_UM")
 
             '出産数量
-            ' SHUSAN_SU is an Int32 column; the combo's values are text, and Mono matches them only as text.
-            cmbShussanVol.SelectedValue = CStr(.Item("SHUSAN_SU"))
+            ' SHUSAN_SU is an Int32 column (empty when the file leaves it blank); the combo's values
+            ' are text, and Mono matches them only as text.
+            cmbShussanVol.SelectedValue = .Item("SHUSAN_SU").ToString
 
             '産科医療保証制度 
             '産科医療制度加入区分
             cmbSankaIryoSeido.SelectedValue = .Item("SANKAIRYO_BUNBENKBN")
 
-            txtNyuinNisu.Value = .Item("NYUIN_NISU")
+            txtNyuinNisu.Value = .Item("NYUIN_NISU").ToString
 
             '備考
             If (Not IsDBNull(.Item("BIKO"))) Then

@@ -49,6 +49,7 @@ Partial Public Class frmMedicalInfo
             If CheckFileExist(filePath) Then
                 'ファイル読込
                 reader = New System.IO.StreamReader(filePath, ENCODING)
+                Using reader
                 ' Every data line overwrites the controls, so when the file holds several data
                 ' lines the last one wins.
                 Do Until reader.EndOfStream
@@ -69,6 +70,7 @@ Partial Public Class frmMedicalInfo
                     End If
                 Loop
                 reader.Close()
+                End Using
             End If
 
             'エンターキー押下時の動作を定義

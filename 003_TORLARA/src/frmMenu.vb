@@ -341,7 +341,7 @@ Public Class frmMenu
                                       "\" + Publics.Share.WM.Util.CommWMInfo.MedicalInfoFileID
 
 
-            Dim sr As StreamReader = New StreamReader(importinfo, Common.ENCODING)
+            Using sr As StreamReader = New StreamReader(importinfo, Common.ENCODING)
             Dim str As String
             Dim arr() As String
             While (sr.EndOfStream <> True)
@@ -375,6 +375,7 @@ Public Class frmMenu
                 End If
             End While
             sr.Close()
+            End Using
 
         Catch ioexp As System.IO.IOException
             Dim err As CommErr.err_object = New CommErr.err_object

@@ -225,7 +225,10 @@ Public Class frmSearchData
 
                     ' Clearing the remembered month forces the next search to reload. Rows already
                     ' added before the read failed would otherwise stay cached as if complete.
+                    ' The earlier month's rows leave the grid too.
                     tmpSeikyuNengetu = Nothing
+                    dgvKekka.DataSource = Nothing
+                    lblHitKensu.Text = "0"
 
                     Return
                 End If
@@ -363,6 +366,7 @@ Public Class frmSearchData
                 SelectedRowIndex = dgvKekka.SelectedRows(0).Index
 
                 insertDataForm.ShowDialog()
+                insertDataForm.Dispose()
 
                 'フォームクラスの設定--------------------------------------
                 With dgvKekka
@@ -698,9 +702,10 @@ Public Class frmSearchData
         Dim msgArray() As String = {FUNCTION_NAME}
         logs.DebugMsgLog("MWMA0001D", msgArray, "")
 
+        Dim fr As Publics.Share.Util.FileReader = Nothing
         Try
 
-            Dim fr As Publics.Share.Util.FileReader = OpenCSVFile(RezeptFilePath)
+            fr = OpenCSVFile(RezeptFilePath)
 
             While fr.Read()
                 If fr.Line = 0 Then '1行目（ヘッダ部）を読込
@@ -719,6 +724,7 @@ Public Class frmSearchData
         Catch ex As Exception
             Dim WMex As New WMException(ex, "")
             WMex.OutputErrInfo(rtbMessage, True)
+            If fr IsNot Nothing Then fr.close()
         Finally
             logs.DebugMsgLog("MWMA0002D", msgArray, "")
 
@@ -751,9 +757,9 @@ Public Class frmSearchData
                     ' isHankaku and isNumber checks on both boxes before this point. If only the
                     ' To box is filled, the insurer number adds no condition at all.
                     GetSearchCondition = GetSearchCondition & SearchAndCond & _
-                    "HOKENSHA_NO >= " & txtHokenshaBangoFrom.Text & _
+                    "HOKENSHA_NO >= " & "'" & txtHokenshaBangoFrom.Text.PadLeft(8) & "'" & _
                     SearchAndCond & _
-                    "HOKENSHA_NO <= " & txtHokenshaBangoTo.Text
+                    "HOKENSHA_NO <= " & "'" & txtHokenshaBangoTo.Text.PadLeft(8) & "'"
                 Else
                     ' A lone From value must match exactly. It is padded on the left with spaces
                     ' to 8 characters, so "123" is compared as "     123".
@@ -1015,7 +1021,9 @@ Public Class frmSearchData
                 .Item("SEINEN_YMD") = SetData(fr, 11)
                 .Item("SEINEN_YMD_DISP") = GetDISP_GYYMMDD(SetData(fr, 11))
                 '在胎週数
-                .Item("ZAITAI_SHUSU") = SetData(fr, 12)
+                If SetData(fr, 12) <> "" Then
+                    .Item("ZAITAI_SHUSU") = SetData(fr, 12)
+                End If
                 '出産の予定年月日
                 .Item("SHUSAN_YMD") = SetData(fr, 13)
                 .Item("SHUSAN_YMD_DISP") = GetDISP_GYYMMDD(SetData(fr, 13))
@@ -1023,9 +1031,13 @@ Public Class frmSearchData
                 .Item("SHIZAN_UM") = SetData(fr, 14)
                 .Item("SHIZAN_UM_DISP") = getCodeName("CWBA006", SetData(fr, 14), "1", "1")
                 '出産に関する手術（帝王切開を含む）が行われたか
-                .Item("SHUSAN_SU") = SetData(fr, 15)
+                If SetData(fr, 15) <> "" Then
+                    .Item("SHUSAN_SU") = SetData(fr, 15)
+                End If
                 '入院期間１（予定）
-                .Item("NYUIN_NISU") = SetData(fr, 16)
+                If SetData(fr, 16) <> "" Then
+                    .Item("NYUIN_NISU") = SetData(fr, 16)
+                End If
                 '産科医療補償制度対象施設における出産予定
                 .Item("SANKAIRYO_BUNBENKBN") = SetData(fr, 17)
                 .Item("SANKAIRYO_BUNBENKBN_DISP") = getCodeName("CWBA008", SetData(fr, 17), "1", "1")

@@ -15,9 +15,9 @@ Namespace My
                 Dim messages() As String
                 Dim systemException As Publics.Share.Util.WelSystemException
                 messages = New String() {"システムエラーが発生しました。"}
-                ' The error is wrapped together with one fixed message, carrying no detail of the
-                ' failure.
-                systemException = New Publics.Share.Util.WelSystemException("MWMA9999E", New System.Exception(e.ToString()), messages)
+                ' The error is wrapped together with one fixed message; the log entry carries the
+                ' exception's text and stack trace.
+                systemException = New Publics.Share.Util.WelSystemException("MWMA9999E", New System.Exception(e.Exception.ToString()), messages)
             End Try
         End Sub
 
