@@ -60,7 +60,7 @@ Partial Public Class frmEditData
                     ' The DataRowView comes from the search form's view, so it refers to a row of
                     ' frmSearchData.DtRezeptData. Edits made through it land in that shared table,
                     ' which is later written out whole.
-                    drvRezeptData = CType(frmSearchData.DvRezeptData(frmSearchData.SelectedRowIndex), DataRowView)
+                    drvRezeptData = frmSearchData.DvRezeptData(frmSearchData.SelectedRowIndex)
                     Me.RezeptDataSeikyuNengetu = Common.GetSeireki_YM(drvRezeptData.Item("SEIKYU_YM"))
                     CreateConboBox()
                     SetRezeptDataToForm()
@@ -113,7 +113,7 @@ Partial Public Class frmEditData
     Private Sub frmEditData_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         '明細編集フォームタイプ
-        Me.EditData_FormType = EditFormType.s_add
+        EditData_FormType = EditFormType.s_add
 
         '終了メッセージ
         logs.MsgLog("MWMA0004I", New String() {Me.Text})
@@ -125,7 +125,7 @@ Partial Public Class frmEditData
     Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
         Dim argsNew(), argsEdit() As String
         Try
-            Select Case Me.EditData_FormType
+            Select Case EditData_FormType
                 Case EditFormType.s_add 'WMA100
                     'ログ出力
                     argsNew = New String() {logs.getMsgLogBtnName(Me.Text, Me.btnBack.Text), frmMenu.Text}
@@ -182,11 +182,11 @@ Partial Public Class frmEditData
             objCommErr.resetErrorMsg(rtbMessage)
             ' Clears error marks left on controls by the previous check before InputCheck sets new
             ' ones.
-            objCommErr.resetError(CType(Me, Control))
+            objCommErr.resetError(Me)
 
             If InputCheck() = True Then
                 'レセプトデータを読み込み、データ件数を返す
-                If Me.EditData_FormType = EditFormType.s_edit And CheckFileExist(Publics.Share.WM.Util.WMCommon.getRezeptFilePath(Me.RezeptDataSeikyuNengetu)) = False Then
+                If EditData_FormType = EditFormType.s_edit And CheckFileExist(Publics.Share.WM.Util.WMCommon.getRezeptFilePath(Me.RezeptDataSeikyuNengetu)) = False Then
                     logs.MsgLog("MWMA0105E", New String() {Me.ErrMsgSeikyuNenGetu})
                     errObj = objCommErr.setErrorObject("MWMA0107E", err_data, args)
                     objCommErr.setErrorMsg(errObj, rtbMessage, False)
@@ -196,7 +196,7 @@ Partial Public Class frmEditData
                     btnUpdate.Enabled = False
                     Exit Sub
                 Else
-                    Select Case Me.EditData_FormType
+                    Select Case EditData_FormType
 
                         Case EditFormType.s_add 'WMA100
                             ' Nothing is written unless the user confirms. Cancel only logs
@@ -418,7 +418,7 @@ Partial Public Class frmEditData
             'エラー情報を消去する。
             objCommErr.resetErrorMsg(rtbMessage)
             ' resetError also clears error marks on the controls, not just the message box.
-            objCommErr.resetError(CType(Me, Control))
+            objCommErr.resetError(Me)
             'フォーカスを制度区分に設定する。
             cmbSeidoKbn.Focus()
 
@@ -464,13 +464,13 @@ Partial Public Class frmEditData
     '==============================================================================
     Private Sub txtSeinenYear_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSeinenYear.Leave
         ' Runs on Leave, so the shown text is normalised before InputCheck reads it.
-        txtSeinenYear.Text = CType(DispRemoveZeroValue(txtSeinenYear.Text), String)
+        txtSeinenYear.Text = DispRemoveZeroValue(txtSeinenYear.Text)
     End Sub
     Private Sub txtSeinenMonth_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSeinenMonth.Leave
-        txtSeinenMonth.Text = CType(DispRemoveZeroValue(txtSeinenMonth.Text), String)
+        txtSeinenMonth.Text = DispRemoveZeroValue(txtSeinenMonth.Text)
     End Sub
     Private Sub txtSeinenDay_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSeinenDay.Leave
-        txtSeinenDay.Text = CType(DispRemoveZeroValue(txtSeinenDay.Text), String)
+        txtSeinenDay.Text = DispRemoveZeroValue(txtSeinenDay.Text)
     End Sub
 
     '==============================================================================
@@ -489,13 +489,13 @@ Partial Public Class frmEditData
     '   備考：txtBox フォーカスがはずれたらゼロを除去する
     '==============================================================================
     Private Sub txtShusanYear_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtShusanYear.Leave
-        txtShusanYear.Text = CType(DispRemoveZeroValue(txtShusanYear.Text), String)
+        txtShusanYear.Text = DispRemoveZeroValue(txtShusanYear.Text)
     End Sub
     Private Sub txtShusanMonth_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtShusanMonth.Leave
-        txtShusanMonth.Text = CType(DispRemoveZeroValue(txtShusanMonth.Text), String)
+        txtShusanMonth.Text = DispRemoveZeroValue(txtShusanMonth.Text)
     End Sub
     Private Sub txtShusanDay_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtShusanDay.Leave
-        txtShusanDay.Text = CType(DispRemoveZeroValue(txtShusanDay.Text), String)
+        txtShusanDay.Text = DispRemoveZeroValue(txtShusanDay.Text)
     End Sub
 
 

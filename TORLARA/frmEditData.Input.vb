@@ -75,7 +75,7 @@ Partial Public Class frmEditData
     ''' Each amount field recalculates the total on every keystroke, so the total always matches
     ''' what is on screen.
     ''' </summary>
-    Private Sub txtBunbenRyou_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBunbenRyou.TextChanged
+    Private Sub txtBunbenRyou_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBunbenRyou.TextChanged
         SumTotal()
     End Sub
     Private Sub txtBunbenKaijoRyou_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBunbenKaijoRyou.TextChanged
@@ -135,18 +135,18 @@ Partial Public Class frmEditData
         ' Defaults are set after the error state is reset. logs, objCommErr and
         ' dfltShussanNengetsu must be assigned before ClearForm is called, because it uses all
         ' three.
-        cmbShussanVol.SelectedValue = "1"
+        cmbShussanVol.SelectedValue = DEFAULT_SHUSAN_COUNT
         cmbShusanGengo.SelectedValue = dfltShussanNengetsu.gengo
         ' The default year and month are shown without a leading zero, the same as a user would
         ' type them.
         txtShusanYear.Text = DispRemoveZeroValue(dfltShussanNengetsu.year)
         txtShusanMonth.Text = DispRemoveZeroValue(dfltShussanNengetsu.month)
-        cmbTeisyutsusaki.SelectedValue = "2"
+        cmbTeisyutsusaki.SelectedValue = DEFAULT_TEISYUTU_CD
 
         logs.DebugMsgLog("MWMA0002D", msgID, "")
     End Sub
 
-    Private Function DispRemoveZeroValue(ByVal Value As String)
+    Private Function DispRemoveZeroValue(ByVal Value As String) As String
 
         ' Only a value of exactly two characters that starts with "0" loses that zero. "05"
         ' becomes "5", while "12", "5" and "00"→"0" follow the same rule.
@@ -166,17 +166,15 @@ Partial Public Class frmEditData
             ' confirms the conversion instead of moving focus. Any other control, or the name
             ' field outside conversion, moves on.
             If Not txtNinpuSimei.Focused OrElse (txtNinpuSimei.Focused And Not txtNinpuSimei.ImeModeFlg) Then
-                ' SelectNextControl's second argument means forward, so True moves to the next
-                ' control despite the variable's name.
-                Dim reverse As Boolean = True
+                Dim forward As Boolean = True
                 ' Only a plain Shift+Enter goes backward. Any other modifier combination still
                 ' moves forward.
                 If e.Modifiers = Keys.Shift Then
-                    reverse = False
+                    forward = False
                 End If
                 ' Only tab stops are visited, controls inside group boxes are included, and focus
                 ' wraps from the last control to the first.
-                SelectNextControl(Me.ActiveControl, reverse, True, True, True)
+                SelectNextControl(Me.ActiveControl, forward, True, True, True)
 
                 ' Marks Enter as used so nothing else on the form acts on the same key press.
                 e.Handled = True
@@ -188,7 +186,7 @@ Partial Public Class frmEditData
 
         ' A colour version of "0" keeps the designer colours. Any other value applies the
         ' configured named colours to the form, groups, buttons and labels.
-        If "0".Equals(CommWMInfo.ColorVersion) = False Then
+        If CodeIdWMConstants.SYSTEM_COLOR_DEFAULT.Equals(CommWMInfo.ColorVersion) = False Then
             ' Color.FromName takes colour names such as "White", so the configured values must be
             ' known colour names.
             Me.BackColor = System.Drawing.Color.FromName(Publics.Share.Util.CommInfo.WindowBaseColor)
@@ -270,7 +268,7 @@ Partial Public Class frmEditData
         End If
     End Sub
 
-    Private Sub ImeTexBox_onImeComposition() Handles txtNinpuSimei.onImeComposition
+    Private Sub ImeTextBox_onImeComposition() Handles txtNinpuSimei.onImeComposition
         ' Set while the IME is composing text in the name field. The Enter handler reads it to
         ' leave Enter to the IME.
         txtNinpuSimei.ImeModeFlg = True
@@ -287,15 +285,11 @@ Partial Public Class frmEditData
     Public Class ImeTextBox
         Inherits System.Windows.Forms.TextBox
         Public _ImeModeFlg As Boolean
-        ''' <summary>
-        ''' The property has no declared type, so it is Object, and the value is converted to
-        ''' Boolean on assignment.
-        ''' </summary>
-        Public Property ImeModeFlg()
+        Public Property ImeModeFlg() As Boolean
             Get
                 Return _ImeModeFlg
             End Get
-            Set(ByVal Value)
+            Set(ByVal Value As Boolean)
                 _ImeModeFlg = Value
             End Set
         End Property

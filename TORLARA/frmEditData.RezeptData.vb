@@ -404,19 +404,19 @@ Partial Public Class frmEditData
                     Throw New Exception(strFileDirectory & ":フォルダの作成に失敗しました。")
                 End If
             End If
-            RezeptFilePath = strFileDirectory & "\" & getRezeptFileName("") '请求数据文件
+            RezeptFilePath = strFileDirectory & "\" & getRezeptFileName("") '請求データファイル
             If CheckFileExist(RezeptFilePath) = False Then
                 isContinuous = False
                 logs.DebugLog("InputData：" & outputString)
                 '新規ファイル登録
-                If (WriteAdd(RezeptFilePath, outputString, isContinuous, System.Text.Encoding.GetEncoding("Shift-Jis"), "") = False) Then
+                If (WriteAdd(RezeptFilePath, outputString, isContinuous, ENCODING, "") = False) Then
                     '異常終了
                     logs.DebugMsgLog("MWMA0002D", logParam, "")
                     Return False
                 End If
             End If
 
-            If (WriteAdd(RezeptFilePath, outputString, isContinuous, System.Text.Encoding.GetEncoding("Shift-Jis"), "") = False) Then
+            If (WriteAdd(RezeptFilePath, outputString, isContinuous, ENCODING, "") = False) Then
                 '異常終了
                 logs.DebugMsgLog("MWMA0002D", logParam, "")
                 Return False
@@ -457,7 +457,6 @@ Partial Public Class frmEditData
         errList = formatCheck(errList, seikyuData)
 
         If (errList.Count = 0) Then
-            errList = New List(Of CommErr.err_object)
             '事務チェック
             errList = clericalWorkCheck(errList, seikyuData)
             If (errList.Count = 0) Then
@@ -487,15 +486,15 @@ Partial Public Class frmEditData
         txtBunbenRyou.Enabled = True
         txtIchibuFutanKin.Enabled = True
 
-        If (cmbBunbenKbn.SelectedValue = "1") Then
-            '分娩区分：1(正常満)　-> 分娩介助料、一部負担金　非活性
+        If (cmbBunbenKbn.SelectedValue = BUNBEN_KBN_NORMAL) Then
+            '分娩区分：1(正常分娩)　-> 分娩介助料、一部負担金　非活性
             txtBunbenKaijoRyou.Value = ""
             txtBunbenKaijoRyou.Enabled = False
             txtIchibuFutanKin.Value = ""
             txtIchibuFutanKin.Enabled = False
 
-        ElseIf (cmbBunbenKbn.SelectedValue = "2") Then
-            '分娩区分：2(代員比乳)　-> 分娩料　非活性
+        ElseIf (cmbBunbenKbn.SelectedValue = BUNBEN_KBN_UNNORMAL) Then
+            '分娩区分：2(異常分娩)　-> 分娩料　非活性
             txtBunbenRyou.Value = ""
             txtBunbenRyou.Enabled = False
         End If
@@ -506,12 +505,12 @@ Partial Public Class frmEditData
 
 #Region "産科医療制度加入区分による請求関連入力項目の制御処理"
     Public Sub SankaIryoSeidoControl()
-        Dim codeList As List(Of codeProparties) = New List(Of codeProparties)
+        Dim codeList As List(Of codeProparties)
 
         '分娩機関番号が空の場合、産科医療制度加入区分を「非加入」、非活性で設定する
         If (CommWMInfo.BunbenKikanNo = "") Then
             codeList = getCodeList("CWBA008", "1", "1")
-            setComboBoxData(cmbSankaIryoSeido, codeList, True, "2")
+            setComboBoxData(cmbSankaIryoSeido, codeList, True, SANKAIRYO_BUNBENKBN_NOTTAISYO)
             cmbSankaIryoSeido.Enabled = False
         End If
     End Sub
@@ -519,12 +518,12 @@ Partial Public Class frmEditData
 
 #Region "分娩区分によるコントロール制御"
     Public Sub BunbenkubunControl()
-        Dim codeList As List(Of codeProparties) = New List(Of codeProparties)
+        Dim codeList As List(Of codeProparties)
 
-        '施設区分が「その他」の場合、分娩区分を「正常満」、非活性で設定する
+        '施設区分が「その他」の場合、分娩区分を「正常分娩」、非活性で設定する
         If (CommWMInfo.KabetsuCd = "0") Then
             codeList = getCodeList("CWBA003", "1", "1")
-            setComboBoxData(cmbBunbenKbn, codeList, True, "1")
+            setComboBoxData(cmbBunbenKbn, codeList, True, BUNBEN_KBN_NORMAL)
             cmbBunbenKbn.Enabled = False
         End If
     End Sub
@@ -538,10 +537,9 @@ Partial Public Class frmEditData
 
     Private Sub SankaIryoHosyoAmtControl()
         '産科医療制度が「非加入」の場合は「産科医療制度」を非活性にし0をセットする
-        If ("2".Equals(cmbSankaIryoSeido.SelectedValue)) Then
+        If (SANKAIRYO_BUNBENKBN_NOTTAISYO.Equals(cmbSankaIryoSeido.SelectedValue)) Then
             txtSankaIryoHosyo.Enabled = False
-            ' The integer 0 is converted to the text "0".
-            txtSankaIryoHosyo.Text = 0
+            txtSankaIryoHosyo.Text = "0"
         Else
             '産科医療制度が「非加入」ではない場合は活性する
             txtSankaIryoHosyo.Enabled = True

@@ -32,7 +32,6 @@ Public Class frmMakeFile
             Me.lblKikanCD.Text = CommWMInfo.IryoKikanCd
             Me.lblKikanName.Text = CommWMInfo.IryoKikanName
 
-            Dim lstCombo As New List(Of Common.codeProparties)
             '年月の指定
             Me.lblSeikyuNengetsu.Text = Common.GetWareki_JDISP_WIDE_S(CommInfo.SeikyuNenGetu) & "分"
             '提出先コンボのセット
@@ -42,10 +41,10 @@ Public Class frmMakeFile
             ' builders read its SelectedValue.
             SummaryAction()
 
-        Catch ex2 As WMException
-            ex2.OutputErrInfo(Me.rtbMessage, True)
-        Catch ex3 As Exception
-            Dim newEx As New WMException(ex3, "")
+        Catch ex As WMException
+            ex.OutputErrInfo(Me.rtbMessage, True)
+        Catch ex As Exception
+            Dim newEx As New WMException(ex, "")
             newEx.OutputErrInfo(Me.rtbMessage, True)
         Finally
             logs.MsgLog("MWMA0004I", msgLogs, "")
@@ -57,7 +56,7 @@ Public Class frmMakeFile
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SummaryAction()
-        Dim total_seikyu_object As WMCommon.total_seikyu_object = New WMCommon.total_seikyu_object
+        Dim total_seikyu_object As WMCommon.total_seikyu_object
         ' Appends records to seikyuFileOutputDataList, so the list must be empty before this runs.
         ' The destination change handler clears it first.
         total_seikyu_object = getGoukei(WMCommon.getRezeptFilePath(""))
@@ -86,7 +85,6 @@ Public Class frmMakeFile
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btnHozon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHozon.Click
-        Dim err_obj As CommErr.err_object = New CommErr.err_object
         ''エラーメッセージとエラー色初期化
         Me.commErr.resetErrorMsg(Me.rtbMessage)
         Me.commErr.resetError(Me)
@@ -116,14 +114,14 @@ Public Class frmMakeFile
                 Throw New ApplicationException("請求データファイルフォルダ不在")
             End If
 
-            ' Starts at 1 so the file is written without a prompt when none exists yet; only an
-            ' answer of 1 from the overwrite prompt lets the write go ahead.
-            Dim ret As Integer = 1
+            ' Starts at OK so the file is written without a prompt when none exists yet; only an
+            ' OK from the overwrite prompt lets the write go ahead.
+            Dim ret As Integer = MsgBoxResult.Ok
             If Common.CheckFileExist(filepath) Then
                 '存在チェック （存在する場合は、上書きしますか？ OK:1、 CANCEL:2）
                 ret = Common.alertOkCancel("MWMA0006W", Nothing, MsgBoxStyle.DefaultButton2)
             End If
-            If ret = 1 Then
+            If ret = MsgBoxResult.Ok Then
                 ' False means an existing file is replaced, not appended to. The lines come from
                 ' the list built when the screen loaded or the destination changed; the source
                 ' file is not read again here.
@@ -152,10 +150,10 @@ Public Class frmMakeFile
             Dim errSubs() As String = {getHozonFileName()}
             Dim newEx As New WMException("MWMA0114E", errSubs, ex, "")
             newEx.OutputErrInfo(Me.rtbMessage, True)
-        Catch ex2 As WMException
-            ex2.OutputErrInfo(Me.rtbMessage, True)
-        Catch ex3 As Exception
-            Dim newEx As New WMException(ex3, "")
+        Catch ex As WMException
+            ex.OutputErrInfo(Me.rtbMessage, True)
+        Catch ex As Exception
+            Dim newEx As New WMException(ex, "")
             newEx.OutputErrInfo(Me.rtbMessage, True)
         Finally
             ' Closes the writer when the write stopped partway through.
@@ -191,10 +189,10 @@ Public Class frmMakeFile
 
             End If
 
-        Catch ex2 As WMException
-            ex2.OutputErrInfo(Me.rtbMessage, True)
-        Catch ex3 As Exception
-            Dim newEx As New WMException(ex3, "")
+        Catch ex As WMException
+            ex.OutputErrInfo(Me.rtbMessage, True)
+        Catch ex As Exception
+            Dim newEx As New WMException(ex, "")
             newEx.OutputErrInfo(Me.rtbMessage, True)
         Finally
             ''完了ログ
@@ -259,13 +257,13 @@ Public Class frmMakeFile
                 Dim dataArray() As String = dataStr.Split(","c)
 
                 If Not isEmpty(dataArray) Then
-                    'レセプト全国共通キー
-                    Dim rezeptzenkokukyouwhakey As String
+                    '提出先コード
+                    Dim teisyutsusakiCd As String
 
-                    rezeptzenkokukyouwhakey = dataArray(CInt("0"))
+                    teisyutsusakiCd = dataArray(CInt(TEISYUTU_CD_POSITION))
 
                     '対象請求データの場合(TOP1～2桁目)
-                    If cmbTeisyutsusaki.SelectedValue.Equals(rezeptzenkokukyouwhakey) Then
+                    If cmbTeisyutsusaki.SelectedValue.Equals(teisyutsusakiCd) Then
                         ' Only rows whose first column equals the selected destination value are
                         ' counted and copied.
                         total_seikyu_object.totalKensu += 1
@@ -273,23 +271,23 @@ Public Class frmMakeFile
                         ' Column 15 holds the birth count. An empty value counts as 0, and a
                         ' non-numeric value throws from Double.Parse. A row with fewer than 30
                         ' columns throws an index error on the lookups below.
-                        Dim syusanSu As Double = New Double
+                        Dim syusanSu As Double
                         'null以外なら
-                        If isEmpty(dataArray(CInt("15"))) Then
-                            syusanSu = Double.Parse(CStr(0))
+                        If isEmpty(dataArray(CInt(SYUSAN_SU_POSITION))) Then
+                            syusanSu = 0
                         Else
-                            syusanSu = Double.Parse(dataArray(CInt("15")))
+                            syusanSu = Double.Parse(dataArray(CInt(SYUSAN_SU_POSITION)))
                         End If
                         total_seikyu_object.totalSyusanSu += syusanSu
 
                         ' Column 29 holds the proxy-received amount, with the same empty-as-zero
                         ' rule.
-                        Dim dairiUketori As Double = New Double
+                        Dim dairiUketori As Double
                         'null以外なら
-                        If isEmpty(dataArray(CInt("29"))) Then
-                            dairiUketori = Double.Parse(CStr(0))
+                        If isEmpty(dataArray(CInt(DAIRIUKETORI_GAKU_POSITION))) Then
+                            dairiUketori = 0
                         Else
-                            dairiUketori = Double.Parse(dataArray(CInt("29")))
+                            dairiUketori = Double.Parse(dataArray(CInt(DAIRIUKETORI_GAKU_POSITION)))
                         End If
                         total_seikyu_object.totalDairiUkeTotal += dairiUketori
 
@@ -340,7 +338,7 @@ Public Class frmMakeFile
         End If
 
         'データ作成
-        Dim dataStr As String = "2," & lngRecNo & "," & _
+        Dim dataStr As String = RECORD_KBN_DATA & "," & lngRecNo & "," & _
                                  GetKoukanShikibetsuCdMeisai() & "," & _
                                  csvFile
 
@@ -362,13 +360,13 @@ Public Class frmMakeFile
         Dim teisyutu As String = CStr(Me.cmbTeisyutsusaki.SelectedValue)
         ' Destination 4 is written as 1 in the control record only. Header and detail codes still
         ' treat it as 4.
-        If teisyutu = "4" Then
-            teisyutu = "1"
+        If teisyutu = TEISYUTU_CD_KIKIN25 Then
+            teisyutu = TEISYUTU_CD_KIKIN
         End If
 
 
         'ＣＳＶデータの変換処理
-        dataStr = "1," & _
+        dataStr = RECORD_KBN_CONTROL & "," & _
                     teisyutu & "," & _
                     lngRecNo & ",0," & _
                     CLng(totalObject.totalKensu + 1) & "," & _
@@ -388,7 +386,7 @@ Public Class frmMakeFile
     Private Sub addHeader(ByVal lngRecNo As Long, ByVal totalObject As WMCommon.total_seikyu_object)
         ' The header shares record type 2 with the details. Totals are written by plain numeric
         ' conversion, without the thousands separators used on screen.
-        Dim dataStr As String = "2," & lngRecNo & "," & _
+        Dim dataStr As String = RECORD_KBN_DATA & "," & lngRecNo & "," & _
                                  GetKoukanShikibetsuCdSeikyu() & "," & _
                                  GetWareki_CD(CommInfo.SeikyuNenGetu, 0) & "," & _
                                  CommWMInfo.TodofukenCd & CommWMInfo.KabetsuCd & CommWMInfo.IryoKikanCd & "," & _
@@ -409,7 +407,7 @@ Public Class frmMakeFile
     Private Sub addGoukei(ByVal lngRecNo As Long, ByVal totalObject As WMCommon.total_seikyu_object)
         ' The footer carries only the record type and its sequence number; totalObject is not
         ' used.
-        Dim dataStr As String = "3," & lngRecNo
+        Dim dataStr As String = RECORD_KBN_END & "," & lngRecNo
         seikyuFileOutputDataList.Add(dataStr)
 
     End Sub
@@ -430,8 +428,7 @@ Public Class frmMakeFile
             Me.btnFolder.Enabled = False
 
             Dim checkObject As FormatCheckMod.err_check_object = New FormatCheckMod.err_check_object
-            Dim errObj As CommErr.err_object = New CommErr.err_object
-            errObj = commErr.setErrorObject("MWMA0102W", checkObject, Nothing)
+            Dim errObj As CommErr.err_object = commErr.setErrorObject("MWMA0102W", checkObject, Nothing)
             commErr.setErrorMsg(errObj, Me.rtbMessage, False)
         Else
             Me.btnHozon.Enabled = True
@@ -461,7 +458,7 @@ Public Class frmMakeFile
     ''' <param name="errMessageSubs">メッセージ配列</param>
     ''' <remarks></remarks>
     Private Sub setErrInfo(ByVal errMsgId As String, Optional ByVal errMessageSubs() As String = Nothing)
-        Dim errObj As CommErr.err_object = New CommErr.err_object
+        Dim errObj As CommErr.err_object
         Dim checkObject As FormatCheckMod.err_check_object = New FormatCheckMod.err_check_object
         checkObject.CheckId = Me.txtFolderPath.Name
         checkObject.CheckName = "保存フォルダ"
@@ -490,10 +487,10 @@ Public Class frmMakeFile
             ' destination would stay in the output.
             Me.seikyuFileOutputDataList = New List(Of String)
             SummaryAction()
-        Catch ex2 As WMException
-            ex2.OutputErrInfo(Me.rtbMessage, True)
-        Catch ex3 As Exception
-            Dim newEx As New WMException(ex3, "")
+        Catch ex As WMException
+            ex.OutputErrInfo(Me.rtbMessage, True)
+        Catch ex As Exception
+            Dim newEx As New WMException(ex, "")
             newEx.OutputErrInfo(Me.rtbMessage, True)
         End Try
     End Sub
@@ -507,11 +504,11 @@ Public Class frmMakeFile
         Dim teisyutu As String = CStr(Me.cmbTeisyutsusaki.SelectedValue)
         ' Destinations 1 and 2 map to 7111, and 3 and 4 map to 7112. Any other value throws, which
         ' stops the record build.
-        If "1".Equals(teisyutu) OrElse "2".Equals(teisyutu) Then
-            Return "7111"
+        If TEISYUTU_CD_KIKIN.Equals(teisyutu) OrElse TEISYUTU_CD_KOKUHO.Equals(teisyutu) Then
+            Return DATA_RECODE_SEIKYU_KOKANSIKIBETU_BANGO_1
         End If
-        If "3".Equals(teisyutu) OrElse "4".Equals(teisyutu) Then
-            Return "7112"
+        If TEISYUTU_CD_KOKUHO25.Equals(teisyutu) OrElse TEISYUTU_CD_KIKIN25.Equals(teisyutu) Then
+            Return DATA_RECODE_SEIKYU_KOKANSIKIBETU_BANGO_2
         End If
         Throw New Exception(Message.GetMessage("MWMA0102E", New String() {"請求データ"}).MsgVal)
 
@@ -526,11 +523,11 @@ Public Class frmMakeFile
         Dim teisyutu As String = CStr(Me.cmbTeisyutsusaki.SelectedValue)
         ' Detail records use 7121 for destinations 1 and 2, and 7122 for 3 and 4. Any other value
         ' throws.
-        If "1".Equals(teisyutu) Or "2".Equals(teisyutu) Then
-            Return "7121"
+        If TEISYUTU_CD_KIKIN.Equals(teisyutu) Or TEISYUTU_CD_KOKUHO.Equals(teisyutu) Then
+            Return DATA_RECODE_MEISAI_KOKANSIKIBETU_BANGO_1
         End If
-        If "3".Equals(teisyutu) OrElse "4".Equals(teisyutu) Then
-            Return "7122"
+        If TEISYUTU_CD_KOKUHO25.Equals(teisyutu) OrElse TEISYUTU_CD_KIKIN25.Equals(teisyutu) Then
+            Return DATA_RECODE_MEISAI_KOKANSIKIBETU_BANGO_2
         End If
         Throw New Exception(Message.GetMessage("MWMA0102E", New String() {"請求データ"}).MsgVal)
 
@@ -543,7 +540,7 @@ Public Class frmMakeFile
     Private Sub WindowColorEdit()
 
         ' When the setting is "0", the designer colors are kept unchanged.
-        If Not "0".Equals(CommWMInfo.ColorVersion) Then
+        If Not CodeIdWMConstants.SYSTEM_COLOR_DEFAULT.Equals(CommWMInfo.ColorVersion) Then
             ' 「標準色」選択時以外の処理
 
             '-------------------------------------------------------

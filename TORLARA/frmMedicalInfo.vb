@@ -76,14 +76,14 @@ Partial Public Class frmMedicalInfo
             'エンターキー押下時の動作を定義
             Me.KeyPreview = True
             ' KeyPreview must be set so the form sees Enter before the focused control does.
-            AddHandler Me.KeyDown, AddressOf frmEditData_KeyDown
+            AddHandler Me.KeyDown, AddressOf frmMedicalInfo_KeyDown
 
-        Catch ex2 As WMException
+        Catch ex As WMException
             '実行中に警告または障害が起きた場合の処理(処理を中断)
-            ex2.OutputErrInfo(rtbMessage, True)
-        Catch ex2 As Exception
+            ex.OutputErrInfo(rtbMessage, True)
+        Catch ex As Exception
             '未知のエラーの場合は、重度の障害を意味する実行時エラーとみなし、システム側のエラー情報付きの例外を発生させる
-            Dim wmex As WMException = New WMException(ex2, "")
+            Dim wmex As WMException = New WMException(ex, "")
             wmex.OutputErrInfo(rtbMessage, True)
         Finally
 
@@ -97,7 +97,7 @@ Partial Public Class frmMedicalInfo
     ''' 確定ボタン押下処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub cmdKakute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKakutei.Click
+    Private Sub btnKakutei_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKakutei.Click
 
         Dim args As String()    '編集用メッセージ
         Dim types() As String
@@ -120,10 +120,10 @@ Partial Public Class frmMedicalInfo
             End If
 
             ' 医療機関基本情報ファイル出力を行う
-            Dim result1 As Boolean
-            result1 = medicalInfoFileMake()
+            Dim fileMade As Boolean
+            fileMade = medicalInfoFileMake()
 
-            If result1 Then     '1件でも正常な出力
+            If fileMade Then     '1件でも正常な出力
                 result = alertMsg("MWMA0006I", types)
                 '@画面項目状態復元
                 Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -194,7 +194,7 @@ Partial Public Class frmMedicalInfo
         commErrObj.resetErrorMsg(rtbMessage)
 
         'コンボボックスに項目を表示する
-        Dim codeList As New List(Of codeProparties)
+        Dim codeList As List(Of codeProparties)
 
         codeList = getCodeList("CWBA000", "0", "1")
         setComboBoxData(cmbFuken, codeList, True, "")
@@ -251,8 +251,6 @@ Partial Public Class frmMedicalInfo
 
         Catch ex As IOException
             Dim errObject As CommErr.err_object         'エラーメッセージオブジェクト
-
-            errObject = New CommErr.err_object
 
             Dim errTypes As String() = {"医療機関等基本情報"}
             errObject = commErrObj.setErrorObject("MWMA0102E", Nothing, errTypes)
@@ -336,7 +334,7 @@ Partial Public Class frmMedicalInfo
         checkErr.resetError(Me)
 
         Dim formatList As New List(Of String)          'チェックリスト
-        Dim codeList As New List(Of codeProparties)     'コードリスト
+        Dim codeList As List(Of codeProparties)     'コードリスト
         Dim keyList As New List(Of String)
 
         Dim keyCheckObj As FormatCheckMod.err_check_object      'チェック用オブジェクト
@@ -356,12 +354,11 @@ Partial Public Class frmMedicalInfo
         '@コンボボックス.背景色←白(赤なしパターン)
         setDefaultColor(cmbKabetu)
         'チェックオブジェクト設定
-        keyCheckObj = New FormatCheckMod.err_check_object
         keyCheckObj = checkErr.getCheckObject(cmbKabetu, "科別")
         errObjectList = codeCheck(errObjectList, keyList, keyCheckObj)
 
         formatList.Clear()
-        formatList.Add("isHissu")
+        formatList.Add(HISSU_CHECK)
 
         '@コンボボックス.背景色←白(赤なしパターン)
         setDefaultColor(cmbFuken)
@@ -369,25 +366,25 @@ Partial Public Class frmMedicalInfo
         errObjectList = formatCheck(errObjectList, formatList, keyCheckObj, Nothing)
 
         formatList.Clear()
-        formatList.Add("isHissu")
-        formatList.Add("checkFixedLength")
-        ' The value after "checkFixedLength" is its length argument, so the two entries must stay
+        formatList.Add(HISSU_CHECK)
+        formatList.Add(FIXED_LENGTH_CHECK)
+        ' The value after FIXED_LENGTH_CHECK is its length argument, so the two entries must stay
         ' adjacent.
         formatList.Add("7")
-        formatList.Add("isHankaku")
-        formatList.Add("isNumber")
+        formatList.Add(HANKAKU_CHECK)
+        formatList.Add(NUMBER_CHECK)
 
         '@変更対象テキストボックス.背景色←白(赤なしパターン)
         setDefaultColor(txtKikanCD)
         keyCheckObj = checkErr.getCheckObject(txtKikanCD, "医療機関等番号")
         errObjectList = formatCheck(errObjectList, formatList, keyCheckObj, Nothing)
 
-        ' There is no "isHissu" here, so the delivery-facility number may be left blank.
+        ' There is no HISSU_CHECK here, so the delivery-facility number may be left blank.
         formatList.Clear()
-        formatList.Add("checkFixedLength")
+        formatList.Add(FIXED_LENGTH_CHECK)
         formatList.Add("10")
-        formatList.Add("isHankaku")
-        formatList.Add("isNumber")
+        formatList.Add(HANKAKU_CHECK)
+        formatList.Add(NUMBER_CHECK)
 
         '@変更対象テキストボックス.背景色←白(赤なしパターン)
         setDefaultColor(txtBunbenKikancd)
@@ -395,12 +392,12 @@ Partial Public Class frmMedicalInfo
         errObjectList = formatCheck(errObjectList, formatList, keyCheckObj, Nothing)
 
         formatList.Clear()
-        formatList.Add("isHissu")
-        formatList.Add("checkMinLength")
+        formatList.Add(HISSU_CHECK)
+        formatList.Add(MIN_LENGTH_CHECK)
         formatList.Add("20")
-        formatList.Add("isBreak")
-        formatList.Add("isHanKakuKanma")
-        formatList.Add("isGaiji")
+        formatList.Add(BREAK_CHECK)
+        formatList.Add(HANKAKU_KANMA_CHECK)
+        formatList.Add(GAIJI_CHECK)
 
         '@変更対象テキストボックス.背景色←白(赤なしパターン)
         setDefaultColor(txtKikanName)
@@ -421,8 +418,6 @@ Partial Public Class frmMedicalInfo
         Dim checkObj As FormatCheckMod.err_check_object ' チェックエラー情報
 
         '相関チェック
-        'エラーオブジェクト生成
-        checkObj = New FormatCheckMod.err_check_object
         'エラーオブジェクト設定
         checkObj = commErrObj.getCheckObject(txtBunbenKikancd, "分娩機関管理番号")
 
@@ -473,17 +468,16 @@ Partial Public Class frmMedicalInfo
     ''' Enterキーが押下されたときの処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmEditData_KeyDown( _
+    Private Sub frmMedicalInfo_KeyDown( _
     ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         'Enterキーが押下された場合、次のコントロールへ移動する
         If e.KeyCode = Windows.Forms.Keys.Enter Then
             'SHIFTが押下されていない場合は順方向、押下されている場合は逆方向
-            Dim SHIFTisPushed As Boolean = (Not e.Modifiers = Keys.Shift)
-            ' This flag is True when Shift is not held, and SelectNextControl reads it as forward.
+            Dim forward As Boolean = (Not e.Modifiers = Keys.Shift)
             ' Plain Enter moves forward, Shift+Enter moves back, and any other combination such as
             ' Ctrl+Shift+Enter also moves forward.
-            Me.SelectNextControl(Me.ActiveControl, SHIFTisPushed, True, True, True)
+            Me.SelectNextControl(Me.ActiveControl, forward, True, True, True)
             'Enterキーのデフォルト処理を抑止する
             e.Handled = True
         End If
@@ -496,7 +490,7 @@ Partial Public Class frmMedicalInfo
     Private Sub WindowColorEdit()
         '0:黒(デフォルト)の場合
         'それ以外の場合は変更が入る
-        If Not "0".Equals(CommWMInfo.ColorVersion) Then
+        If Not CodeIdWMConstants.SYSTEM_COLOR_DEFAULT.Equals(CommWMInfo.ColorVersion) Then
             'ウィンドウ背景色
             Me.BackColor = Drawing.Color.FromName(CommInfo.WindowBaseColor)
             gpbKihon.BackColor = Drawing.Color.FromName(CommInfo.WindowBaseColor)

@@ -54,8 +54,6 @@ Public Class frmMenu
             'プロパティデータの取得
             Common.setPropertiesDataAll("CodeMaster.properties")
 
-            Dim bInitComboBoxData As Boolean = False
-
             Dim comDeb As New CommErr
             ' Clear any earlier text in the message area before the facility file checks write
             ' into it.
@@ -120,7 +118,6 @@ Public Class frmMenu
 
         Finally
             'プロセス制御ログ出力【終了】
-            Dim args() As String = Nothing
             Dim ary() As String = {Me.Text}
             ' This end-of-process entry pairs with MWMA0003I logged at start.
             logs.MsgLog("MWMA0004I", ary, "")
@@ -142,7 +139,7 @@ Public Class frmMenu
                 logs.MsgLog("MWMA0005I", args, "")
 
                 Dim frmEdit As New frmEditData
-                frmEditData.EditData_FormType = 0
+                frmEditData.EditData_FormType = frmEditData.EditFormType.s_add
 
                 frmEdit.ShowDialog()
 
@@ -210,7 +207,7 @@ Public Class frmMenu
     ''' <summary>
     ''' 医療機関等基本情報ボタン押下
     ''' </summary>
-    Private Sub cmdMedicalInfo_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMedicalInfo.Click
+    Private Sub cmdMedicalInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMedicalInfo.Click
         Try
 
             'プロセス制御ログ出力【開始】
@@ -378,9 +375,8 @@ Public Class frmMenu
             End Using
 
         Catch ioexp As System.IO.IOException
-            Dim err As CommErr.err_object = New CommErr.err_object
             Dim arg() As String = {"医療機関等基本情報ファイル"}
-            err = objCommErr.setErrorMessage("MWMA0100E", "", arg)
+            Dim err As CommErr.err_object = objCommErr.setErrorMessage("MWMA0100E", "", arg)
             ' The read error is rethrown as an IOException carrying the formatted MWMA0100E text.
             ' The callers' IOException handlers depend on this type.
             Throw New IOException(err.errMessage)
@@ -450,7 +446,7 @@ Public Class frmMenu
 
         ' "1" selects the _Main palette and "2" the _Sub palette. Any other value leaves the
         ' CommInfo colours as they were.
-        If "1".Equals(color) Then
+        If Publics.Share.WM.Util.CodeIdWMConstants.SYSTEM_COLOR_MAIN.Equals(color) Then
             CommInfo.WindowBaseColor = Publics.Share.WM.Util.CommWMInfo.WindowBaseColor_Main                  '画面のベース色
             CommInfo.WindowGroupTitleFontColor = Publics.Share.WM.Util.CommWMInfo.WindowGroupTitleFontColor_Main    '枠のタイトル文字色
             CommInfo.WindowGroupFontColor = Publics.Share.WM.Util.CommWMInfo.WindowGroupFontColor_Main         '画面のベースの文字色
@@ -461,7 +457,7 @@ Public Class frmMenu
             CommInfo.TableRowColor = Publics.Share.WM.Util.CommWMInfo.TableRowColor_Main   'テーブル行1行目テーブルのベースの色
             CommInfo.TableFontColor = Publics.Share.WM.Util.CommWMInfo.TableFontColor_Main 'テーブルのベースの文字色
 
-        ElseIf "2".Equals(color) Then
+        ElseIf Publics.Share.WM.Util.CodeIdWMConstants.SYSTEM_COLOR_SUB.Equals(color) Then
 
             CommInfo.WindowBaseColor = Publics.Share.WM.Util.CommWMInfo.WindowBaseColor_Sub                   '画面のベース色
             CommInfo.WindowGroupTitleFontColor = Publics.Share.WM.Util.CommWMInfo.WindowGroupTitleFontColor_Sub     '枠のタイトル文字色
@@ -483,7 +479,7 @@ Public Class frmMenu
     Private Sub WindowColorEdit()
 
         ' With ColorVersion "0" the designer colours are kept unchanged.
-        If Not "0".Equals(Publics.Share.WM.Util.CommWMInfo.ColorVersion) Then
+        If Not Publics.Share.WM.Util.CodeIdWMConstants.SYSTEM_COLOR_DEFAULT.Equals(Publics.Share.WM.Util.CommWMInfo.ColorVersion) Then
 
             '-------------------------------------------------------------
             '　コントロールの色

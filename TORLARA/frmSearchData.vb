@@ -26,7 +26,7 @@ Public Class frmSearchData
     ''' The western year-month the cached DtRezeptData was loaded for. The search compares it with
     ''' the requested month to decide whether to reload the file.
     ''' </summary>
-    Public tmpSeikyuNengetu As String = ""
+    Public loadedSeikyuNengetu As String = ""
     Public ErrMsgSeikyuNenGetu As String = ""
     Public searchCondition As SearchCondition '検索条件
     Public objCommErr As New Publics.Share.Util.CommErr
@@ -41,7 +41,7 @@ Public Class frmSearchData
     ''' <summary>
     ''' 画面INITIALIZE処理
     ''' </summary>
-    Private Sub DataSarch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSearchData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             '制限のあるカラーテーマ対応
@@ -57,7 +57,7 @@ Public Class frmSearchData
             DsRezeptData = New DataSet(DATASET_NAME)
 
             '帳票提出元区分コードリスト作成
-            Dim stCodeList As New List(Of Publics.Share.Util.Common.codeProparties)
+            Dim stCodeList As List(Of Publics.Share.Util.Common.codeProparties)
 
             '請求年月コンボセット
             Dim nengapi As New Publics.Share.Util.Common.nengappi_status
@@ -93,7 +93,7 @@ Public Class frmSearchData
             Me.KeyPreview = True
             ' Works only because KeyPreview is True, which lets the form see keys before the
             ' focused control.
-            AddHandler Me.KeyDown, AddressOf frmEditData_KeyDown
+            AddHandler Me.KeyDown, AddressOf frmSearchData_KeyDown
 
         Catch ex As WMException
             ' A WMException already carries its own message, and other exceptions are wrapped
@@ -204,9 +204,9 @@ Public Class frmSearchData
             '提出ファイルの読込処理を行う
             'データテーブルが設定されていない又は、前回検索された請求年月と異なる場合、
             'テーブル更新処理を行う
-            If (IsNothing(DtRezeptData) Or SearchSeikyuNenGetu <> tmpSeikyuNengetu) Then
+            If (IsNothing(DtRezeptData) Or SearchSeikyuNenGetu <> loadedSeikyuNengetu) Then
 
-                tmpSeikyuNengetu = SearchSeikyuNenGetu
+                loadedSeikyuNengetu = SearchSeikyuNenGetu
 
                 'レセプトデータ用DataTable作成処理
                 DsRezeptData = New DataSet
@@ -226,7 +226,7 @@ Public Class frmSearchData
                     ' Clearing the remembered month forces the next search to reload. Rows already
                     ' added before the read failed would otherwise stay cached as if complete.
                     ' The earlier month's rows leave the grid too.
-                    tmpSeikyuNengetu = Nothing
+                    loadedSeikyuNengetu = Nothing
                     dgvKekka.DataSource = Nothing
                     lblHitKensu.Text = "0"
 
@@ -348,19 +348,19 @@ Public Class frmSearchData
 
             Dim insertDataForm As New frmEditData
             '連携パラメータの設定-----------------------------------------
-            frmEditData.EditData_FormType = 1
+            frmEditData.EditData_FormType = frmEditData.EditFormType.s_edit
 
             Dim chkObj As New Publics.Share.Util.FormatCheckMod.err_check_object
             Dim nowerr As New Publics.Share.Util.CommErr.err_object
 
-            Dim msgArray() As String = {logs.getMsgLogBtnName(Me.Text, Me.btnChange.Text), "出産育児一時金請求書データ作成業務 - 訂正"}
+            Dim msgArray() As String = {logs.getMsgLogBtnName(Me.Text, Me.btnChange.Text), frmEditData.FORMNAME_EDIT}
             logs.MsgLog("MWMA0005I", msgArray, "")
 
             '一行選択で実行するように変更
             If dgvKekka.SelectedRows.Count = 1 Then
 
                 '変更前の件数を保持
-                Dim m_Count As Integer = dgvKekka.RowCount
+                Dim countBefore As Integer = dgvKekka.RowCount
 
                 '選択された行のIndex情報を保持
                 SelectedRowIndex = dgvKekka.SelectedRows(0).Index
@@ -372,7 +372,7 @@ Public Class frmSearchData
                 With dgvKekka
                     ' Rebinding picks up whatever the dialog left in the shared view.
                     .DataSource = DvRezeptData
-                    If m_Count <> .RowCount Then
+                    If countBefore <> .RowCount Then
                         .ClearSelection()   '選択の解除
                     End If
                     .Refresh()
@@ -569,7 +569,7 @@ Public Class frmSearchData
             '確認メッセージ
             Dim ret As Integer = Common.alertOkCancel("MWMA0003W", Nothing, MsgBoxStyle.DefaultButton2)
 
-            If ret <> 1 Then
+            If ret <> MsgBoxResult.Ok Then
                 'キャンセル
 
                 logs.MsgLog("MWMA0007I", msgArray, "")
@@ -717,14 +717,13 @@ Public Class frmSearchData
             End While
             fr.close()
 
-            ' On an exception there is no explicit Return, so the function ends with the Boolean
-            ' default and returns False. The caller treats that as a read failure.
             Return True
 
         Catch ex As Exception
             Dim WMex As New WMException(ex, "")
             WMex.OutputErrInfo(rtbMessage, True)
             If fr IsNot Nothing Then fr.close()
+            Return False
         Finally
             logs.DebugMsgLog("MWMA0002D", msgArray, "")
 
@@ -884,8 +883,8 @@ Public Class frmSearchData
             ' Clears highlighting from earlier checks before checking again.
             cmnErr.resetError(Me)
             checkInput.Clear()
-            checkInput.Add("isHankaku")
-            checkInput.Add("isNumber")
+            checkInput.Add(Publics.Share.Util.FormatCheckMod.HANKAKU_CHECK)
+            checkInput.Add(Publics.Share.Util.FormatCheckMod.NUMBER_CHECK)
 
             ' 保険者番号
             hokenNo_from_object = objCommErr.getCheckObject(txtHokenshaBangoFrom, "保険者番号(自)")
@@ -984,7 +983,6 @@ Public Class frmSearchData
     ''' <remarks></remarks>
     Public Sub setRowsRezeptTbl(ByVal fr As Publics.Share.Util.FileReader, ByRef dt As DataTable)
         Try
-            Dim stCodeList As New List(Of Publics.Share.Util.Common.codeProparties)
             ' Rows.Add() with no arguments appends a row of defaults, and the assignments below
             ' fill that last row.
             dt.Rows.Add()
@@ -994,7 +992,7 @@ Public Class frmSearchData
                 ' The _DISP columns hold code names for the grid and report. They are computed
                 ' only at load time and are not written back to the file.
                 .Item("TEISYUTSUSAKI_DISP") = getCodeName("CWBA009", SetData(fr, 0), "1", "1")
-                '保険者番号（企業設定の実施機関コード）
+                '保険者番号
                 .Item("HOKENSHA_NO") = SetData(fr, 1)
                 '請求年月
                 .Item("SEIKYU_YM") = SetData(fr, 2)
@@ -1024,21 +1022,21 @@ Public Class frmSearchData
                 If SetData(fr, 12) <> "" Then
                     .Item("ZAITAI_SHUSU") = SetData(fr, 12)
                 End If
-                '出産の予定年月日
+                '出産年月日
                 .Item("SHUSAN_YMD") = SetData(fr, 13)
                 .Item("SHUSAN_YMD_DISP") = GetDISP_GYYMMDD(SetData(fr, 13))
-                '産科医療補償制度対象施設での出産
+                '死産有無
                 .Item("SHIZAN_UM") = SetData(fr, 14)
                 .Item("SHIZAN_UM_DISP") = getCodeName("CWBA006", SetData(fr, 14), "1", "1")
-                '出産に関する手術（帝王切開を含む）が行われたか
+                '出産数量
                 If SetData(fr, 15) <> "" Then
                     .Item("SHUSAN_SU") = SetData(fr, 15)
                 End If
-                '入院期間１（予定）
+                '入院日数
                 If SetData(fr, 16) <> "" Then
                     .Item("NYUIN_NISU") = SetData(fr, 16)
                 End If
-                '産科医療補償制度対象施設における出産予定
+                '産科医療制度加入区分
                 .Item("SANKAIRYO_BUNBENKBN") = SetData(fr, 17)
                 .Item("SANKAIRYO_BUNBENKBN_DISP") = getCodeName("CWBA008", SetData(fr, 17), "1", "1")
                 '入院料金
@@ -1176,17 +1174,17 @@ Public Class frmSearchData
     End Function
 
     ''' <summary>
-    ''' Returns tran when value is empty according to Common.isEmpty, and value otherwise.
+    ''' Returns replacement when value is empty according to Common.isEmpty, and value otherwise.
     ''' </summary>
-    Public Function nvl(ByVal value As String, ByVal tran As String) As String
+    Public Function nvl(ByVal value As String, ByVal replacement As String) As String
         If Common.isEmpty(value) = True Then
-            value = tran
+            value = replacement
         End If
 
         Return value
     End Function
 
-    Private Sub frmEditData_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmSearchData_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyCode = Keys.Enter Then
             'Shiftキーとの同時操作（True:Shiftと同時押しされていない場合）
@@ -1204,7 +1202,7 @@ Public Class frmSearchData
     Private Sub WindowColorEdit()
 
         '制限のあるカラーテーマ時以外
-        If Not "0".Equals(CommWMInfo.ColorVersion) Then
+        If Not CodeIdWMConstants.SYSTEM_COLOR_DEFAULT.Equals(CommWMInfo.ColorVersion) Then
             'フォーム/グループ/ラベル背景
             Me.BackColor = Color.FromName(Publics.Share.Util.CommInfo.WindowBaseColor)
             gpbJyoken.BackColor = Color.FromName(Publics.Share.Util.CommInfo.WindowBaseColor)

@@ -30,11 +30,11 @@ Partial Public Class rptRezeptList
             End If
 
             '証番号最小最大設定
-            Tilde1.Text = ""
+            Tilde1.Text = blank
             ' Both bounds must be present. With only one bound, the mark stays blank. And
             ' evaluates both sides, which is harmless here.
             If Not isEmpty(txtHokenNoFrom.Text) And Not isEmpty(txtHokenNoTo.Text) Then
-                Tilde1.Text = "～"
+                Tilde1.Text = Tilde
             End If
 
             '提出先
@@ -46,12 +46,12 @@ Partial Public Class rptRezeptList
                 txtTeisyutsusaki.Text = strName
             End If
 
-            '請求種
-            Dim bunbenNo As String = txtSeidoKbn.Text
-            If Not isEmpty(bunbenNo) Then
+            '制度区分
+            Dim seidoKbn As String = txtSeidoKbn.Text
+            If Not isEmpty(seidoKbn) Then
                 ' The last two arguments differ between the three lookups and are kept exactly as
                 ' each list needs them.
-                Dim strName As String = getCodeName("CWBA004", bunbenNo, "1", "2")
+                Dim strName As String = getCodeName("CWBA004", seidoKbn, "1", "2")
                 txtSeidoKbn.Text = strName
             End If
 
@@ -69,7 +69,7 @@ Partial Public Class rptRezeptList
     End Sub
 
     '帳票印刷時
-    Private Sub UserReport_DataSourceChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataSourceChanged
+    Private Sub rptRezeptList_DataSourceChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataSourceChanged
 
     End Sub
 

@@ -10,16 +10,11 @@ Partial Public Class rptRezeptList
     ' <A Name="Member"> メンバー
     '=========================================================
 
-    Public Const Tilde As String = "～"                               ' 浪ダッシュ
+    Public Const Tilde As String = "～"                               ' 波ダッシュ
     Public Const blank As String = ""
     ''' <summary>
-    ''' A field initializer runs once per construction. A report instance reused for another run
-    ''' keeps whatever value the previous run left here.
-    ''' </summary>
-    Private cursors As Integer = 0
-    ''' <summary>
-    ''' This has the same per-instance lifetime as cursors: it starts False only when a new report
-    ''' object is built.
+    ''' It starts False only when a new report object is built. A report instance reused for
+    ''' another run keeps whatever value the previous run left here.
     ''' </summary>
     Private pageHeaderFlg As Boolean = False
 
