@@ -64,7 +64,7 @@ Public Module ClericalWorkCheckMod
 
         '■共通処理 ----------------------------------------------------------------------------------------------
         '審査年月
-        If CInt(seikyuData(2).CheckValue) < CInt("201704") Then
+        If CInt(seikyuData(2).CheckValue) < CInt(DATA_CHECK_YYYYMM_2017) Then
             '-----------------施術日数　文法チェック-----------------
             '添付種類（５）
             '施術年月
@@ -407,7 +407,7 @@ Public Module ClericalWorkCheckMod
 
 #Region "The method to each judgement"
 
-#Region "草案1.0.0 針灸・足文法"
+#Region "相関チェック"
 
     '21-001 文法・必須チェック（添付種類（５）） チェック通過時：True エラー時：False
     '添付種類（確認項目「１」、「２」、「４」））

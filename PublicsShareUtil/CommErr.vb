@@ -41,13 +41,13 @@ Public Class CommErr
         'ｸﾗｽにチェックオブジェクトをセット
         Dim controlMenber As System.Windows.Forms.Control.ControlCollection
         controlMenber = form.Controls
-        Dim enableOB As Control = New Control
+        Dim enableOB As Control
         Dim cMenberSub As System.Windows.Forms.Control.ControlCollection
         ' Only top-level controls and the direct children of top-level GroupBoxes are visited.
         ' Controls nested deeper, or inside other containers, are never read.
         For k As Integer = 0 To controlMenber.Count - 1
             If TypeOf (controlMenber(k)) Is System.Windows.Forms.GroupBox Then
-                cMenberSub = CType(controlMenber(k), System.Windows.Forms.GroupBox).Controls
+                cMenberSub = controlMenber(k).Controls
                 For i As Integer = 0 To cMenberSub.Count - 1
                     enableOB = cMenberSub(i)
                     ' Every visited control goes through tmpNengappiData before the slot search,
@@ -89,7 +89,7 @@ Public Class CommErr
     Private Sub tmpNengappiData(c As Control)
         ' The date parts are picked out by exact control name. A renamed control silently stops
         ' feeding its date.
-        Dim cname As String = c.Name.ToString
+        Dim cname As String = c.Name
         Select Case cname
             Case "cmbSeinenGengo"
                 seinengappiNengappi.gengo = getCheckObjectItemValue(c)
@@ -226,7 +226,6 @@ Public Class CommErr
 
             errObjectId = errObjectList.errObjectIdList(i).ToString
 
-            Dim enableOB As Control = New Control
             Dim cMenber As System.Windows.Forms.Control.ControlCollection
             cMenber = form.Controls
 
@@ -264,7 +263,6 @@ Public Class CommErr
             ' it twice does no harm.
             For j As Integer = 0 To errObjectList(i).errObjectIdList.Count - 1
                 errObjectId = errObjectList(i).errObjectIdList(j).ToString
-                Dim enableOB As Control = New Control
                 Dim cMenber As System.Windows.Forms.Control.ControlCollection
                 cMenber = form.Controls
                 setErrorBackColor(cMenber, errObjectId)
@@ -288,7 +286,7 @@ Public Class CommErr
 
             If TypeOf (cMenber(i)) Is System.Windows.Forms.GroupBox Then
                 '取得したコントロールがグループボックスの場合
-                cMenberSub = CType(cMenber(i), System.Windows.Forms.GroupBox).Controls
+                cMenberSub = cMenber(i).Controls
 
                 For j As Integer = 0 To cMenberSub.Count - 1
 
@@ -349,7 +347,7 @@ Public Class CommErr
         For i As Integer = 0 To cMenber.Count - 1
 
             If TypeOf (cMenber(i)) Is System.Windows.Forms.GroupBox Then
-                cMenberSub = CType(cMenber(i), System.Windows.Forms.GroupBox).Controls
+                cMenberSub = cMenber(i).Controls
 
                 For j As Integer = 0 To cMenberSub.Count - 1
                     enableOB = cMenberSub(j)

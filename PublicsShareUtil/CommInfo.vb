@@ -2,7 +2,6 @@ Option Strict On
 
 Imports System.Runtime.InteropServices
 Imports System.Data
-Imports Publics.Share.FormatCheckMod
 Imports System.Configuration
 
 

@@ -316,7 +316,7 @@ Public Module Common
 
 
 
-#Region "12.和暦西暦変換処理"
+#Region "和暦西暦変換処理"
 
     Public Structure warekiStartEndDate
         Dim warekiStartYear As String
@@ -841,7 +841,6 @@ Public Module Common
         Dim sw_gengo As Integer
         Dim sw_year As Integer
         Dim sw_month As Integer
-        Dim nengetu_status As nengappi_status = Nothing
 
         sw_gengo = 0
         sw_year = 0
@@ -880,7 +879,6 @@ Public Module Common
         Dim sw_gengo As Integer
         Dim add_sw_year, add_sw_month As String
         Dim sw_year_int, sw_month_int As Integer
-        Dim nengetu_status As nengappi_status = Nothing
 
         sw_gengo = 0
         sw_year_int = 0
@@ -928,7 +926,6 @@ Public Module Common
         Dim sw_gengo, sw_day As Integer
         Dim add_sw_year, add_sw_month, add_sw_day As String
         Dim sw_year_int, sw_month_int As Integer
-        Dim nengetu_status As nengappi_status = Nothing
 
         sw_gengo = 0
         sw_year_int = 0
@@ -991,7 +988,6 @@ Public Module Common
         Dim sw_month As Integer
         Dim add_sw_year As String
         Dim add_sw_month As String
-        Dim nengetu_status As nengappi_status = Nothing
 
         sw_gengo = 0
         sw_year = 0
@@ -1073,7 +1069,6 @@ Public Module Common
         Dim sw_gengo As Integer
         Dim sw_year As Integer
         Dim sw_month As Integer
-        Dim nengetu_status As nengappi_status = Nothing
 
         sw_gengo = 0
         sw_year = 0
@@ -1476,8 +1471,8 @@ Public Module Common
         Dim sHM As String
         Dim nengappiStatus As nengappi_status
         Dim nengappiStr As String
+        Dim nT As String
         Dim nMM As String
-        Dim nDD As String
         Dim nY As String
 
         Try
@@ -1500,10 +1495,9 @@ Public Module Common
             sHM = CInt(nengappiStatus.month)
             '"平成19年8月" の形にします
             '***************************************
-            nMM = If(nY < 10, " " & nY.ToString, nY.ToString)
-            ' Here nMM holds the padded year and nDD the padded month.
-            nDD = If(sHM < 10, " " & sHM.ToString, sHM.ToString)
-            nengappiStr = GetJGengo(sHD) & " " & nMM & "年" & nDD & "月"
+            nT = If(nY < 10, " " & nY.ToString, nY.ToString)
+            nMM = If(sHM < 10, " " & sHM.ToString, sHM.ToString)
+            nengappiStr = GetJGengo(sHD) & " " & nT & "年" & nMM & "月"
 
             Return nengappiStr
         Catch ex As Exception
@@ -1545,22 +1539,19 @@ Public Module Common
         Dim deta As Byte()
 
 
-        Dim sjiStr As Encoding = Encoding.GetEncoding("Shift-Jis")
-
-        Dim posi2 As Integer = sjiStr.GetByteCount(str) - Start + 1
+        Dim posi2 As Integer = ENCODING.GetByteCount(str) - Start + 1
 
         If Length = 0 OrElse Length > posi2 Then
             Length = posi2
         End If
 
-        Dim title As Encoding = Encoding.GetEncoding("Shift-Jis")
         deta = Nothing
         ReDim deta(Length - 1)
-        Array.Copy(title.GetBytes(str), Start - 1, deta, 0, Length)
+        Array.Copy(ENCODING.GetBytes(str), Start - 1, deta, 0, Length)
         'バイト配列から文字列
 
-        Dim retStr As String = title.GetString(deta)
-        Dim posi As Integer = sjiStr.GetByteCount(retStr) - Start + 1
+        Dim retStr As String = ENCODING.GetString(deta)
+        Dim posi As Integer = ENCODING.GetByteCount(retStr) - Start + 1
         If Length = posi - 1 Then
             Return retStr.Substring(0, retStr.Length - 1)
         Else
@@ -1576,7 +1567,7 @@ Public Module Common
     ''' <remarks></remarks>
     Public Sub ClearInputControl(ByVal form As Control)
 
-        Dim ctl As Control = New Control()
+        Dim ctl As Control
         Dim ctls As Control.ControlCollection = form.Controls     ' フォーム上の全コントロール
 
         For ctlLoop As Integer = 0 To form.Controls.Count - 1     ' すべての要素に対してループ
@@ -1905,13 +1896,13 @@ Public Module Common
     ''' 基準日年の設定
     ''' </summary>
     ''' <param name="comboBox">設定するコンボボックス</param>
-    ''' <param name="kijyunZouGen">表示する年の元号（0：システム日の元号）</param>
+    ''' <param name="kijyunGengo">表示する年の元号（0：システム日の元号）</param>
     ''' <remarks></remarks>
-    Public Sub setComboBoxKijyunNenData(ByVal comboBox As ComboBox, Optional ByVal kijyunZouGen As Integer = 0)
+    Public Sub setComboBoxKijyunNenData(ByVal comboBox As ComboBox, Optional ByVal kijyunGengo As Integer = 0)
 
-        If kijyunZouGen = 0 Then kijyunZouGen = getFormatInfo().Calendar.GetEra(Now)
+        If kijyunGengo = 0 Then kijyunGengo = getFormatInfo().Calendar.GetEra(Now)
         comboBox.Refresh()
-        comboBox.DataSource = getKijyunNenComboData(kijyunZouGen)
+        comboBox.DataSource = getKijyunNenComboData(kijyunGengo)
         comboBox.ValueMember = COLUM_VALUE
         comboBox.DisplayMember = COLUM_TEXT
 
@@ -2206,10 +2197,10 @@ Public Module Common
     ''' <summary>
     ''' システム年から表示内容を決定
     ''' </summary>
-    ''' <param name="kijyunZouGen"></param>
+    ''' <param name="kijyunGengo"></param>
     ''' <returns>コンボボックス表示用データテーブル</returns>
     ''' <remarks></remarks>
-    Private Function getKijyunNenComboData(Optional ByVal kijyunZouGen As Integer = 0) As DataView
+    Private Function getKijyunNenComboData(Optional ByVal kijyunGengo As Integer = 0) As DataView
 
         Dim dispDateMin As Date
         Dim dispDateMax As Date
@@ -2244,7 +2235,7 @@ Public Module Common
                 dispDateMin = DateSerial(dispDateMax.Year, 12, Integer.Parse(KIJYUN_DAY_IRYOKIKAN)).AddDays(-1)
 
                 For gengoLoop = calture.GetEra(dispDateMax) To calture.GetEra(dispDateMin)
-                    If kijyunZouGen = gengoLoop Then
+                    If kijyunGengo = gengoLoop Then
                         sortNo = sortNo + 1
                         For jCounter = 0 To regJpnEras.Count - 1
                             If gengoLoop = regJpnEras.Item(jCounter).codeVlue Then
@@ -2294,7 +2285,7 @@ Public Module Common
         Dim formatInfo As DateTimeFormatInfo = getFormatInfo()
         Dim sysYear As String = formatInfo.Calendar.GetYear(Date.Now)
         Dim tgtMonth As String
-        tgtMonth = getDefaultMonth()
+        tgtMonth = getDefaultMonthPlus()
         ' A "13" moves the default into the next era year, and a "00" moves it back one year.
         If tgtMonth.Equals(MONTH_END_BEFORE) Then
             sysYear = (Integer.Parse(sysYear) - 1).ToString
@@ -2317,7 +2308,7 @@ Public Module Common
         Era = formatInfo.Calendar.GetEra(Date.Now)
         Year = formatInfo.Calendar.GetYear(Date.Now)
         Dim tgtMonth As String
-        tgtMonth = getDefaultMonth()
+        tgtMonth = getDefaultMonthPlus()
         ' Era, year and month are compared as text. Only this one combination gives "5". Every
         ' other date gives "0", which setComboBoxGengoData reads as "select minGengo".
         If Era.Equals("4") And Year.Equals("31") And tgtMonth.Equals("05") Then
@@ -2344,11 +2335,9 @@ Public Module Common
         Return ZERO_SUPRESS(rtnMonth, 2)
     End Function
 
-    Private Function getDefaultMonth() As String
+    Private Function getDefaultMonthPlus() As String
         Dim rtnMonth As String = ""
 
-        ' Despite its name, this returns the current month up to the 25th and the next month from
-        ' the 26th.
         rtnMonth = getDefaultMonthPlus(KIJYUN_DAY_IRYOKIKAN)
 
         Return ZERO_SUPRESS(rtnMonth, 2)
@@ -2356,7 +2345,7 @@ Public Module Common
 
     Private Function getAdjustmentMonth(Optional ByVal defultMonth As String = "") As String
         If isEmpty(defultMonth) Then
-            defultMonth = getDefaultMonth()
+            defultMonth = getDefaultMonthPlus()
         End If
         ' The year is not changed here. Callers that produce "00" or "13" adjust the year
         ' themselves.
@@ -2853,7 +2842,7 @@ Public Module Common
 
             For i As Integer = 0 To codeList.Count - 1
 
-                codeProperties = CType(codeList.Item(i), codeProparties)
+                codeProperties = codeList.Item(i)
                 strValue = codeProperties.codeVlue
                 If codeValue.Equals(strValue) Then
                     Return codeProperties.codeName
@@ -2871,10 +2860,9 @@ Public Module Common
 
     'Shift_JISに変換し、1バイトの文字（半角）が含まれる場合はFalse、すべて2バイト文字（全角）の場合はTrueを返す
     Public Function chkEiSu(ByVal Data As String) As Boolean
-        Dim enc As Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
 
         For Each c As Char In Data.ToCharArray
-            If enc.GetByteCount(c) = NARROW_BYTE_COUNT Then
+            If ENCODING.GetByteCount(c) = NARROW_BYTE_COUNT Then
                 Return False
             End If
         Next

@@ -47,7 +47,6 @@ Public Class Message
             While Fr.Read
 
                 Dim srtInf As srtMsg
-                srtInf = New srtMsg
                 ' Rows flagged "1" and rows with an empty ID are skipped. When an ID repeats, the
                 ' first row is kept.
                 srtInf = setLineData(Fr)

@@ -171,8 +171,8 @@ Public Class UserStatusBar
         Dim grayBrush As System.Drawing.Brush = Nothing
 
         Dim boldFont, normalFont, DrawFont As System.Drawing.Font
-        boldFont = New System.Drawing.Font("ＭＳ ゴシック", CSng(9.75), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        normalFont = New System.Drawing.Font("ＭＳ ゴシック", CSng(9.75), System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        boldFont = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        normalFont = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         DrawFont = boldFont
         Dim _BackGroundColor2 As System.Drawing.Color = _BackGroundColor, _FontColor2 As System.Drawing.Color = _FontColor
 

@@ -136,11 +136,12 @@ Public Class UserTextBox_NumOnly
 
             ' 1文字ずつ許可された文字かどうか調べる
             If chTarget = chPermit Then
-                ' Reaching the end of the loop with no match returns False, the default value.
                 Return True
             End If
 
         Next
+
+        Return False
 
     End Function
 

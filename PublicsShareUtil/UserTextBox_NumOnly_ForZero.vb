@@ -137,6 +137,8 @@ Public Class UserTextBox_NumOnly_ForZero
 
         Next
 
+        Return False
+
     End Function
 
 

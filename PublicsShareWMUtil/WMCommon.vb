@@ -69,14 +69,14 @@ Public Module WMCommon
         ' Codes "1" and "2" use KabetsuCd as stored, with no CInt step. Codes "3" and "4" map
         ' KabetsuCd "1" to prefix "3" and "0" to "4"; for example, "0" with IryoKikanCd "1234567"
         ' gives "41234567.UKE". Any other combination returns "".
-        If "1".Equals(teisyutusakiCd) OrElse "2".Equals(teisyutusakiCd) Then
-            SeikyuFileName = CommWMInfo.KabetsuCd + CommWMInfo.IryoKikanCd + ".UKE"
+        If TEISYUTU_CD_KIKIN.Equals(teisyutusakiCd) OrElse TEISYUTU_CD_KOKUHO.Equals(teisyutusakiCd) Then
+            SeikyuFileName = CommWMInfo.KabetsuCd + CommWMInfo.IryoKikanCd + FILE_EXT_UKE
 
-        ElseIf "3".Equals(teisyutusakiCd) OrElse "4".Equals(teisyutusakiCd) Then
+        ElseIf TEISYUTU_CD_KOKUHO25.Equals(teisyutusakiCd) OrElse TEISYUTU_CD_KIKIN25.Equals(teisyutusakiCd) Then
             If "1".Equals(CommWMInfo.KabetsuCd) Then
-                SeikyuFileName = "3" + CommWMInfo.IryoKikanCd + ".UKE"
+                SeikyuFileName = "3" + CommWMInfo.IryoKikanCd + FILE_EXT_UKE
             ElseIf "0".Equals(CommWMInfo.KabetsuCd) Then
-                SeikyuFileName = "4" + CommWMInfo.IryoKikanCd + ".UKE"
+                SeikyuFileName = "4" + CommWMInfo.IryoKikanCd + FILE_EXT_UKE
             End If
         End If
 
@@ -90,7 +90,7 @@ Public Module WMCommon
     ''' <param name="seikyuNengetu"></param>
     ''' <returns>パス</returns>
     ''' <remarks></remarks>
-    Public Function getSeikyuDataFileDirectory(Optional teisyutusakiCd As String = "2", Optional seikyuNengetu As String = "") As String
+    Public Function getSeikyuDataFileDirectory(Optional teisyutusakiCd As String = TEISYUTU_CD_KOKUHO, Optional seikyuNengetu As String = "") As String
         If Common.isEmpty(seikyuNengetu) Then
             seikyuNengetu = CommInfo.SeikyuNenGetu
         End If
@@ -99,13 +99,13 @@ Public Module WMCommon
 
         Dim subDirectoryName As String = ""
 
-        If "1".Equals(teisyutusakiCd) Then
+        If TEISYUTU_CD_KIKIN.Equals(teisyutusakiCd) Then
             subDirectoryName = "kikin"
-        ElseIf "2".Equals(teisyutusakiCd) Then
+        ElseIf TEISYUTU_CD_KOKUHO.Equals(teisyutusakiCd) Then
             subDirectoryName = "kokuho"
-        ElseIf "3".Equals(teisyutusakiCd) Then
+        ElseIf TEISYUTU_CD_KOKUHO25.Equals(teisyutusakiCd) Then
             subDirectoryName = "kokuho25"
-        ElseIf "4".Equals(teisyutusakiCd) Then
+        ElseIf TEISYUTU_CD_KIKIN25.Equals(teisyutusakiCd) Then
             subDirectoryName = "kikin25"
         End If
 
@@ -127,18 +127,18 @@ Public Module WMCommon
     Public Sub setTEISYUTSUSAKIComboBox(comboBox As ComboBox, SeikyuNenGetu As String)
 
         'コード一覧のリスト取得
-        Dim teisyutsuSakicdList As New List(Of Common.codeProparties)
+        Dim teisyutsuSakicdList As List(Of Common.codeProparties)
         teisyutsuSakicdList = Common.getCodeList("CWBA009", "0", "1")
 
         '請求年月が2017年4月より前の場合、提出先コード「4」を除外する
-        If SeikyuNenGetu < "201704" Then
+        If SeikyuNenGetu < DATA_CHECK_YYYYMM_2017 Then
             ' This string comparison orders months correctly only while both sides are six-digit
             ' yyyymm. For example, "201703" < "201704" removes code "4".
-            teisyutsuSakicdList = Common.delCodeList(teisyutsuSakicdList, "4")
+            teisyutsuSakicdList = Common.delCodeList(teisyutsuSakicdList, TEISYUTU_CD_KIKIN25)
         End If
 
         '「提出先」コンボボックスに値を設定
-        Common.setComboBoxData(comboBox, teisyutsuSakicdList, False, "2")
+        Common.setComboBoxData(comboBox, teisyutsuSakicdList, False, TEISYUTU_CD_KOKUHO)
 
     End Sub
 
