@@ -27,7 +27,7 @@ Public Class LogComposer
         '環境
         m_Env = CommInfo.Env
         'デバックモード
-        m_Debug = CommInfo.DebugMode.Equals("2")
+        m_Debug = CommInfo.DebugMode.Equals(SystemConfigConstants.DEBUG_MODE_DEBUG)
         '機能ID
         m_FuncId = CommInfo.FuncID
         'ユーザーID
@@ -135,7 +135,7 @@ Public Class LogComposer
             strLvl = FormatLogLvl(srtInf)
 
             'ログ内容
-            If CommInfo.Env = "WM" Then
+            If CommInfo.Env = SystemConfigConstants.EXE_FLG_IRYOKIKAN Then
                 ' In the WM environment the user ID is left out of the line.
                 strLogContents = dtToday & " " & strLvl & " [" & CommInfo.VersionNo & "] [" & m_FuncId & "] " & srtInf.MsgId & "：" & srtInf.MsgVal & strErrorInf
             Else
@@ -169,7 +169,7 @@ Public Class LogComposer
                 strLvl = FormatLogLvl(srtInf)
 
                 'ログ内容
-                If CommInfo.Env = "WM" Then
+                If CommInfo.Env = SystemConfigConstants.EXE_FLG_IRYOKIKAN Then
                     strLogContents = dtToday & " " & strLvl & " [" & m_FuncId & "] " & srtInf.MsgId & "：" & srtInf.MsgVal & strErrorInf
                 Else
                     strLogContents = dtToday & " " & strLvl & " [" & m_UserId & "] [" & m_FuncId & "] " & srtInf.MsgId & "：" & srtInf.MsgVal & strErrorInf
@@ -211,7 +211,6 @@ Public Class LogComposer
         End Select
     End Function
 
-    '未使用
     Public Function getMsgLogBtnName(ByVal displyName As String, ByVal btnName As String) As String
         ' ("Search", "OK") gives "Search[OK]".
         Dim strMsgLvl As String = displyName + "[" + btnName + "]"
@@ -242,7 +241,6 @@ Public Class LogComposer
     ''' <param name="info"></param>
     ''' <remarks></remarks>
     Public Sub debugSqlPrint(ByVal oraCommand As OracleCommand, ByVal info As String)
-        Dim strTemp As String = info
         ' This info line has no timestamp, and it is written even when debug mode is off.
         Common.WriteAdd(m_logFilePath, info, m_append, m_Encoding, "")
         WritePrintSql(oraCommand)

@@ -168,22 +168,21 @@ Public Class UserStatusBar
     Private Sub UserStatusBar_DrawItem(ByVal sender As Object, ByVal sbdevent As System.Windows.Forms.StatusBarDrawItemEventArgs) Handles MyBase.DrawItem
         Dim backColorBrush As System.Drawing.Brush
         backColorBrush = Nothing
-        Dim grayBrush As System.Drawing.Brush = Nothing
+        Dim fontBrush As System.Drawing.Brush = Nothing
 
         Dim boldFont, normalFont, DrawFont As System.Drawing.Font
         boldFont = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         normalFont = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         DrawFont = boldFont
-        Dim _BackGroundColor2 As System.Drawing.Color = _BackGroundColor, _FontColor2 As System.Drawing.Color = _FontColor
 
         Try
             Dim sfStringFormat As New System.Drawing.StringFormat
             sfStringFormat.Alignment = System.Drawing.StringAlignment.Near
             sfStringFormat.LineAlignment = System.Drawing.StringAlignment.Center
             sfStringFormat.FormatFlags = System.Drawing.StringFormatFlags.NoWrap
-            grayBrush = New System.Drawing.SolidBrush(_FontColor2)
-            backColorBrush = New System.Drawing.SolidBrush(_BackGroundColor2)
-            sbdevent.Graphics.DrawString(sbdevent.Panel.Text, DrawFont, grayBrush, New System.Drawing.RectangleF(sbdevent.Bounds.X, sbdevent.Bounds.Y, sbdevent.Bounds.Width, sbdevent.Bounds.Height), sfStringFormat)
+            fontBrush = New System.Drawing.SolidBrush(_FontColor)
+            backColorBrush = New System.Drawing.SolidBrush(_BackGroundColor)
+            sbdevent.Graphics.DrawString(sbdevent.Panel.Text, DrawFont, fontBrush, New System.Drawing.RectangleF(sbdevent.Bounds.X, sbdevent.Bounds.Y, sbdevent.Bounds.Width, sbdevent.Bounds.Height), sfStringFormat)
             sfStringFormat.Dispose()
         Catch
         Finally
@@ -191,8 +190,8 @@ Public Class UserStatusBar
             ' is disposed only if it was created; the fonts always are.
             boldFont.Dispose()
             normalFont.Dispose()
-            If grayBrush IsNot Nothing Then
-                grayBrush.Dispose()
+            If fontBrush IsNot Nothing Then
+                fontBrush.Dispose()
             End If
             If backColorBrush IsNot Nothing Then
                 backColorBrush.Dispose()
