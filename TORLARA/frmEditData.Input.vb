@@ -218,10 +218,7 @@ Partial Public Class frmEditData
             lblSeikyuNenGetu.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
             lblSeikyuGengo.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
             lblSeikyuTuki.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
-            lblSeikyuNenGetu.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
-            lblSeikyuNen.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
             lblSeikyuNen1.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
-            lblSeikyuTuki.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
             lblSeikyuTuki1.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
 
             lblKabetu1.ForeColor = Drawing.Color.FromName(CommInfo.WindowGroupFontColor)
