@@ -2,7 +2,7 @@ Imports System.IO
 Imports Publics.Share.Util
 Imports Publics.Share.WM.Util
 
-''' <summary>Job 3: new claim entry.</summary>
+''' <summary>New claim entry.</summary>
 Public Class EditDataTests
 
     ''' <summary>A normal delivery: national health insurance, destination 2, born in Heisei.</summary>

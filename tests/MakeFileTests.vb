@@ -2,7 +2,7 @@ Imports System.IO
 Imports Publics.Share.Util
 Imports Publics.Share.WM.Util
 
-''' <summary>Job 8: the claim data file (.UKE) of a month.</summary>
+''' <summary>The claim data file (.UKE) of a month.</summary>
 Public Class MakeFileTests
 
     Private Shared Sub Choose(ByVal form As frmMakeFile, ByVal destination As String)

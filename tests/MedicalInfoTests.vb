@@ -2,7 +2,7 @@ Imports System.IO
 Imports Publics.Share.Util
 Imports Publics.Share.WM.Util
 
-''' <summary>Job 2: facility registration.</summary>
+''' <summary>Facility registration.</summary>
 Public Class MedicalInfoTests
 
     Private Shared Sub Fill(ByVal form As frmMedicalInfo, ByVal fuken As String, ByVal code As String, ByVal kabetu As String, ByVal number As String, ByVal name As String)

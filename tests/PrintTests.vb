@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Publics.Share.Util
 
-''' <summary>Job 7: printing the search result to PDF through the report and the engine's stand-in.</summary>
+''' <summary>Printing the search result to PDF through the report and the engine's stand-in.</summary>
 Public Class PrintTests
 
     Private Shared Function PdfText() As String

@@ -1,6 +1,6 @@
 Imports Publics.Share.Util
 
-''' <summary>The rules the jobs rest on: messages, code lists, eras, format and clerical checks.</summary>
+''' <summary>The rules the screens rest on: messages, code lists, eras, format and clerical checks.</summary>
 Public Class RuleTests
 
     <Fact>

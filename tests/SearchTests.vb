@@ -2,7 +2,7 @@ Imports System.IO
 Imports Publics.Share.Util
 Imports Publics.Share.WM.Util
 
-''' <summary>Jobs 4 to 6: search, correction and deletion.</summary>
+''' <summary>Search, correction and deletion.</summary>
 Public Class SearchTests
 
     ''' <summary>Opens the menu and writes three claims into the file of the month it has chosen.</summary>

@@ -3,7 +3,7 @@ Imports System.Threading
 Imports Publics.Share.Util
 Imports Publics.Share.WM.Util
 
-''' <summary>Job 1 (start and menu) and job 9 (exit).</summary>
+''' <summary>Start and menu, and exit.</summary>
 Public Class StartTests
 
     Friend Shared Sub WriteFacilityFile()

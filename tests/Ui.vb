@@ -64,13 +64,12 @@ Friend Module Ui
 
     Public Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not form.Visible OrElse handled.Contains(form) Then Continue For
+            If Not form.Visible Then Continue For
             If form.GetType().Name = "MessageBoxForm" Then
-                handled.Add(form)
-                Messages.Add(CStr(form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)))
+                If handled.Add(form) Then Messages.Add(CStr(form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)))
+                ' Answered on every tick until it closes: an answer given before its modal loop starts is lost.
                 form.DialogResult = Answer
-            ElseIf form.Modal Then
-                handled.Add(form)
+            ElseIf form.Modal AndAlso handled.Add(form) Then
                 Dialogs.Add(form.Name)
                 ' Run after this tick, so that message boxes the handler opens are answered too.
                 Dim handler As Action(Of Form) = If(OnDialog, Sub(f) f.Close())
