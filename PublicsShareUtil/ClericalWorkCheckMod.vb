@@ -454,7 +454,7 @@ Public Module ClericalWorkCheckMod
                 ' matches only "00" or "67". Those prefixes, and so every 6-character value, may
                 ' not carry code "1". All other prefixes may not carry code "2", including the
                 ' "01" of a 4-character value.
-                If "00,67".IndexOf(Part1) >= 0 Then
+                If HOKEN_NO_HOBETU.IndexOf(Part1) >= 0 Then
                     If checkObjectSesshuYys.CheckValue = "1" Then
                         '施術年月日チェックエラーの場合
                         errObjectList.Add(commErrObj.setErrorObjects("MWMA0201E", checkObject, errmsgHenkan, errTargetNames))

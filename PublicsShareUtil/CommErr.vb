@@ -192,12 +192,12 @@ Public Class CommErr
     ''' <param name="errMessageBox"></param>
     ''' <param name="Addmode"></param>
     ''' <remarks></remarks>
-    Public Sub setErrorMsg(ByVal errObjectList As CommErr.err_object, ByVal errMessageBox As System.Windows.Forms.RichTextBox, Optional ByVal Addmode As Boolean = False)
+    Public Sub setErrorMsg(ByVal errObject As CommErr.err_object, ByVal errMessageBox As System.Windows.Forms.RichTextBox, Optional ByVal Addmode As Boolean = False)
         Dim msgBuff As String
 
         ' Both errMessageId and errMessage must be set, because ToString on Nothing throws.
         ' Example output: "ID：message text".
-        msgBuff = errObjectList.errMessageId.ToString + "：" + errObjectList.errMessage.ToString
+        msgBuff = errObject.errMessageId.ToString + "：" + errObject.errMessage.ToString
         If Addmode = False Then
             'メッセージが上書きモードの場合
             errMessageBox.Lines = {}
@@ -218,13 +218,13 @@ Public Class CommErr
     ''' <param name="errObjectList"></param>
     ''' <param name="form"></param>
     ''' <remarks></remarks>
-    Public Sub setError(ByVal errObjectList As CommErr.err_object, ByVal form As Control)
+    Public Sub setError(ByVal errObject As CommErr.err_object, ByVal form As Control)
         Dim errObjectId As String
         ' errObjectIdList must not be Nothing. Records built by setErrorMessages always carry at
         ' least one ID.
-        For i As Integer = 0 To errObjectList.errObjectIdList.Count - 1
+        For i As Integer = 0 To errObject.errObjectIdList.Count - 1
 
-            errObjectId = errObjectList.errObjectIdList(i).ToString
+            errObjectId = errObject.errObjectIdList(i).ToString
 
             Dim cMenber As System.Windows.Forms.Control.ControlCollection
             cMenber = form.Controls
@@ -278,7 +278,7 @@ Public Class CommErr
     ''' <remarks></remarks>
     Private Sub setErrorBackColor(cMenber As System.Windows.Forms.Control.ControlCollection, ByVal errObjectId As String)
         'エラー項目を取得
-        Dim enableOB As New Control
+        Dim enableOB As Control
         ' The search stops at the first control whose name matches. An ID with no matching control
         ' changes nothing.
         Dim cMenberSub As System.Windows.Forms.Control.ControlCollection
@@ -340,7 +340,7 @@ Public Class CommErr
     ''' </summary>
     Private Sub resetErrorBackColor(cMenber As System.Windows.Forms.Control.ControlCollection)
         'エラー項目を取得
-        Dim enableOB As New Control
+        Dim enableOB As Control
         Dim cMenberSub As System.Windows.Forms.Control.ControlCollection
         ' The same two levels are visited as when marking, so every control setErrorBackColor can
         ' colour is cleared here.
@@ -418,12 +418,10 @@ Public Class CommErr
                                     ByVal checkObject As FormatCheckMod.err_check_object, _
                                     ByVal subs() As String, _
                                     Optional ByVal errObjectIds As List(Of String) = Nothing) As CommErr.err_object
-        Dim errObj As err_object = New err_object()
-
-        errObj = setErrorMessages(msgId, checkObject.CheckId, subs, errObjectIds)
+        Dim errObj As err_object = setErrorMessages(msgId, checkObject.CheckId, subs, errObjectIds)
 
         ' When Env is "WM" the record leaves errObjectName and errObjectValue as Nothing.
-        If CommInfo.Env = "WM" Then
+        If CommInfo.Env = SystemConfigConstants.EXE_FLG_IRYOKIKAN Then
             Return errObj
         End If
 
@@ -493,17 +491,17 @@ Public Class CommErr
     ''' <param name="itemName">対象項目名</param>
     ''' <returns>項目クラス</returns>
     ''' <remarks></remarks>
-    Public Function getCheckObject(ByVal form As Control, ByVal itemName As String) As FormatCheckMod.err_check_object
+    Public Function getCheckObject(ByVal targetControl As Control, ByVal itemName As String) As FormatCheckMod.err_check_object
 
-        Dim err_object As FormatCheckMod.err_check_object = New FormatCheckMod.err_check_object
+        Dim checkObject As FormatCheckMod.err_check_object = New FormatCheckMod.err_check_object
 
         ' CheckId is the control name, so it must match the name used in the error ID lists for
         ' marking to find it.
-        err_object.CheckId = form.Name
-        err_object.CheckName = itemName
-        err_object.CheckValue = getCheckObjectItemValue(form)
+        checkObject.CheckId = targetControl.Name
+        checkObject.CheckName = itemName
+        checkObject.CheckValue = getCheckObjectItemValue(targetControl)
 
-        Return err_object
+        Return checkObject
 
     End Function
     ''' <summary>
@@ -512,35 +510,35 @@ Public Class CommErr
     ''' <param name="form"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function getCheckObjectItemValue(ByVal form As Control) As String
+    Public Function getCheckObjectItemValue(ByVal targetControl As Control) As String
         Dim value As String = ""
 
         ' The custom text boxes are tested before TextBox so that, if they derive from it, Value
         ' is read instead of Text.
-        If TypeOf (form) Is UserTextBox_NumOnly Then
-            Dim ctrl As UserTextBox_NumOnly = CType(form, UserTextBox_NumOnly)
+        If TypeOf (targetControl) Is UserTextBox_NumOnly Then
+            Dim ctrl As UserTextBox_NumOnly = CType(targetControl, UserTextBox_NumOnly)
             value = ctrl.Value
 
-        ElseIf TypeOf (form) Is UserTextBox_NumOnly_ForZero Then
-            Dim ctrl As UserTextBox_NumOnly_ForZero = CType(form, UserTextBox_NumOnly_ForZero)
+        ElseIf TypeOf (targetControl) Is UserTextBox_NumOnly_ForZero Then
+            Dim ctrl As UserTextBox_NumOnly_ForZero = CType(targetControl, UserTextBox_NumOnly_ForZero)
             value = ctrl.Value
 
-        ElseIf TypeOf (form) Is System.Windows.Forms.TextBox Then
-            Dim ctrl As System.Windows.Forms.TextBox = CType(form, System.Windows.Forms.TextBox)
+        ElseIf TypeOf (targetControl) Is System.Windows.Forms.TextBox Then
+            Dim ctrl As System.Windows.Forms.TextBox = CType(targetControl, System.Windows.Forms.TextBox)
             value = ctrl.Text
-        ElseIf TypeOf (form) Is System.Windows.Forms.ComboBox Then
-            Dim ctrl As System.Windows.Forms.ComboBox = CType(form, System.Windows.Forms.ComboBox)
+        ElseIf TypeOf (targetControl) Is System.Windows.Forms.ComboBox Then
+            Dim ctrl As System.Windows.Forms.ComboBox = CType(targetControl, System.Windows.Forms.ComboBox)
             ' SelectedValue can be Nothing when nothing is selected, so callers can receive
             ' Nothing rather than "".
             value = ctrl.SelectedValue
-        ElseIf TypeOf (form) Is System.Windows.Forms.Label Then
-            Dim ctrl As System.Windows.Forms.Label = CType(form, System.Windows.Forms.Label)
+        ElseIf TypeOf (targetControl) Is System.Windows.Forms.Label Then
+            Dim ctrl As System.Windows.Forms.Label = CType(targetControl, System.Windows.Forms.Label)
             value = ctrl.Text
-        ElseIf TypeOf (form) Is System.Windows.Forms.MaskedTextBox Then
-            Dim ctrl As System.Windows.Forms.MaskedTextBox = CType(form, System.Windows.Forms.MaskedTextBox)
+        ElseIf TypeOf (targetControl) Is System.Windows.Forms.MaskedTextBox Then
+            Dim ctrl As System.Windows.Forms.MaskedTextBox = CType(targetControl, System.Windows.Forms.MaskedTextBox)
             value = ctrl.Text
-        ElseIf TypeOf (form) Is System.Windows.Forms.CheckBox Then
-            Dim ctrl As System.Windows.Forms.CheckBox = CType(form, System.Windows.Forms.CheckBox)
+        ElseIf TypeOf (targetControl) Is System.Windows.Forms.CheckBox Then
+            Dim ctrl As System.Windows.Forms.CheckBox = CType(targetControl, System.Windows.Forms.CheckBox)
             ' A CheckBox reads as "1" when checked and "0" otherwise. Control types not listed
             ' here give "".
             value = UNCHECKED_VALUE

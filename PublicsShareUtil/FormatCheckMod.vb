@@ -1897,12 +1897,12 @@ Public Module FormatCheckMod
     ''' <summary>
     ''' 日付大小比較
     ''' </summary>
-    ''' <param name="formStr">開始日</param>
+    ''' <param name="fromStr">開始日</param>
     ''' <param name="toStr">終了日</param>
     ''' <param name="inputValue">入力値</param>
     ''' <returns>チェックの結果</returns>
     ''' <remarks></remarks>
-    Public Function isDateBetween(ByVal formStr As String, _
+    Public Function isDateBetween(ByVal fromStr As String, _
                                        ByVal toStr As String, _
                                        ByVal inputValue As String) As Boolean
 
@@ -1913,18 +1913,18 @@ Public Module FormatCheckMod
             End If
 
             '1.2 開始・終了が空、かつ最大最小値が空でない場合、比較を行わない
-            If Common.isEmpty(formStr) And Common.isEmpty(toStr) Then
+            If Common.isEmpty(fromStr) And Common.isEmpty(toStr) Then
                 Return False
             End If
 
             '2 日付かどうか
-            If Not (IsDate(formStr) And IsDate(toStr) And IsDate(inputValue)) Then
+            If Not (IsDate(fromStr) And IsDate(toStr) And IsDate(inputValue)) Then
                 Return False
             End If
 
             ' All three strings are parsed with the current culture, and both bounds are
             ' inclusive.
-            Dim dtFrom As DateTime = DateTime.Parse(formStr)
+            Dim dtFrom As DateTime = DateTime.Parse(fromStr)
             Dim dtTo As DateTime = DateTime.Parse(toStr)
             Dim dtInputValue As DateTime = DateTime.Parse(inputValue)
 
@@ -2197,12 +2197,7 @@ Public Module FormatCheckMod
     End Function
 
     Private Function getGaijiCheck(ByVal iHex As Integer) As Boolean
-        Dim strHex As String
-
         Try
-            '10進数を16進数に変換
-            strHex = Hex(iHex)
-
             ' BORDER_VALUE.Length counts every element of the two-dimensional array (27 rows ×
             ' 2 = 54), so dividing by 2 gives the row count. Both bounds of a row are
             ' inclusive.
@@ -2273,7 +2268,7 @@ Public Module FormatCheckMod
         ' The display flag is "0" in both cases. The environment only changes the third
         ' argument (sortFlg in the overload below), and the MWMA0016E message lists codes in
         ' the order returned.
-        If CommInfo.Env = "WM" Then
+        If CommInfo.Env = SystemConfigConstants.EXE_FLG_IRYOKIKAN Then
             codeList = Common.getCodeList(code, "0", "1")
         Else
             codeList = Common.getCodeList(code, "0", "2")
