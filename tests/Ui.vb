@@ -62,12 +62,19 @@ Friend Module Ui
         Next
     End Sub
 
+    ''' <summary>Answers the dialogs of the calling UI thread; a second UI thread's timer may call it at the same time.</summary>
     Public Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        SyncLock handled
+            AnswerOwnDialogs()
+        End SyncLock
+    End Sub
+
+    Private Sub AnswerOwnDialogs()
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not form.Visible Then Continue For
+            If Not form.Visible OrElse form.InvokeRequired Then Continue For
             If form.GetType().Name = "MessageBoxForm" Then
                 If handled.Add(form) Then Messages.Add(CStr(form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)))
-                ' Answered on every tick until it closes: an answer given before its modal loop starts is lost.
+                ' Answered on every tick until it closes.
                 form.DialogResult = Answer
             ElseIf form.Modal AndAlso handled.Add(form) Then
                 Dialogs.Add(form.Name)
