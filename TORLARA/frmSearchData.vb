@@ -108,7 +108,7 @@ Public Class frmSearchData
     ''' <summary>
     ''' データグリッドビューの行数が変化した時の処理
     ''' </summary>
-    Private Sub dgvKekka_RowStateChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowStateChangedEventArgs) Handles dgvKekka.RowStateChanged
+    Private Sub dgvKekka_RowStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvKekka.RowStateChanged, dgvKekka.DataSourceChanged
 
         Try
             '検索件数に行数を反映

@@ -60,13 +60,13 @@ Public Class SearchTests
                                  form.txtHokenshaBangoTo.Text = ""
                                  form.txtHokenshaBangoFrom.Text = "6132013"
                                  form.btnSearch.PerformClick()
-                                 found.Add(Names(form))
+                                 found.Add(Names(form) & "/" & form.lblHitKensu.Text & "/" & form.btnPrint.Enabled)
                                  form.txtHokenshaBangoFrom.Text = "13800A"
                                  form.btnSearch.PerformClick()
                                  shown = form.rtbMessage.Text
                                  marked = form.txtHokenshaBangoFrom.BackColor
                              End Sub)
-        Assert.Equal({"ヤマダ スズキ タナカ/3", "スズキ/1", "タナカ", "ヤマダ", ""}, found)
+        Assert.Equal({"ヤマダ スズキ タナカ/3", "スズキ/1", "タナカ", "ヤマダ", "/0/False"}, found)
         Assert.StartsWith("MWMA0007E：", shown)
         Assert.Equal(Color.Pink, marked)
         Ui.Run(Sub() menu.Close())
