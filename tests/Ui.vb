@@ -54,6 +54,10 @@ Friend Module Ui
     End Sub
 
     Private Sub [Loop]()
+        ' Under Mono a timer started on a thread that has no message queue yet waits in a list of
+        ' all threads, and the next thread that activates a window takes it over, a second UI
+        ' thread too. DoEvents gives this thread its queue first, so the timer stays on it.
+        Application.DoEvents()
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, AddressOf AnswerDialogs
         timer.Start()
